@@ -1,0 +1,56 @@
+Partial Class FrmService
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents RibbonPage2 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents btn_Kaydet As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn_KaydetYeni As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn_Yeni As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btn_Liste As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn_Sil As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn_Yazdir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnyazdir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem4 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents SkinDropDownButtonItem1 As DevExpress.XtraBars.SkinDropDownButtonItem
+    Friend WithEvents XtraTabPage3 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents XtraTabPage2 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents LabelControl20 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl42 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl19 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtstkkod As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtkayittarih As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtstkcins As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txttemsilci As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents LabelControl15 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl33 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtadres As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents txtyetkili As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents XtraTabControl1 As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents txtkayitno As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl23 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtaciklama As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents btnListService As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BehaviorManager1 As DevExpress.Utils.Behaviors.BehaviorManager
+    Friend WithEvents txtoncelikdurumu As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl24 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCarKod As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtCarUnvan As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtservisno As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtbildirentel As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtSeriNo As DevExpress.XtraEditors.ButtonEdit
+End Class

@@ -1,0 +1,57 @@
+Partial Class FrmService
+      Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+    Friend WithEvents LabelControl26 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txteposta As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl27 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnCarInfo As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnStkInfo As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btn_Aktivite As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn_Servis As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents chkServis As DevExpress.XtraEditors.ToggleSwitch
+    Friend WithEvents txtservisbastarih As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtarizatalep As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents txtarizalabel As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtservistarihlabel As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl21 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl22 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtbitis As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents txtservisbittar As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtbaslangic As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtil As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtilce As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtulke As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents chkGaranti As DevExpress.XtraEditors.ToggleSwitch
+    Friend WithEvents DockManager1 As DevExpress.XtraBars.Docking.DockManager
+    Friend WithEvents XtraTabControl2 As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents XtraTabPage1 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl25 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lblOzkod5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtozkod5 As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtozkod2 As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents lblOzkod3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblOzkod2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtozkod3 As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtozkod1 As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents lblOzkod4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblOzkod1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtozkod4 As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents GroupControl8 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents txtKategoriKod As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl5 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn5 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn6 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemMemoEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemMemoEdit
+    Friend WithEvents GridColumn1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn50 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents secSil As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents secBtnSil As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+End Class
