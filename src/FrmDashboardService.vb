@@ -59,7 +59,7 @@ Public Class FrmDashboardService
     ''' </summary>
     Public Async Function GetCoordinatesAsync(address As String) As Task(Of Tuple(Of Double, Double))
         ' OpenStreetMap Nominatim API'sine istek yap
-        Dim nominatimUrl As String = $"https://nominatim.openstreetmap.org/search?format=json&q={Uri.EscapeDataString(address)}"
+        Dim nominatimUrl As String = $"{If(Configuration.ConfigurationManager.AppSettings("NominatimUrl"), "https://nominatim.openstreetmap.org")}/search?format=json&q={Uri.EscapeDataString(address)}"
         Using client As New HttpClient()
             client.DefaultRequestHeaders.Add("User-Agent", "Obredex Tech ERP / 1.0 (contact@erp-vendor.example)")
             Try

@@ -1,0 +1,71 @@
+Imports System.Data.SqlClient
+Imports System.IO
+Imports ObredexCommon
+Imports ObredexCommon.Obredex.Editors
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the SQL Server stand-in once for the test run, on a free loopback port with a new data
+''' folder and the sample data, and points the program's shared connection at it. Message boxes
+''' are answered here: OK unless a test says otherwise.
+''' </summary>
+Public Module TestServer
+    Private server As Process
+    Public ReadOnly Property Root As String = FindRoot()
+
+    Public Sub Start()
+        Messages.Answer = Function(text) DialogResult.OK
+        Messages.Said.Clear()
+        If server IsNot Nothing Then Return
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim port = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
+        listener.Stop()
+        Dim data = Path.Combine(Path.GetTempPath(), "quaverex-tests-" & Guid.NewGuid().ToString("N"))
+        Dim dll = Directory.GetFiles(Path.Combine(Root, "stubs", "SqlServer", "bin"), "SqlServer.dll", SearchOption.AllDirectories).
+            OrderByDescending(Function(f) File.GetLastWriteTime(f)).First()
+        Dim info As New ProcessStartInfo("dotnet", $"""{dll}"" --port {port} --data ""{data}"" --schema ""{Path.Combine(Root, "src", "Database")}"" --sample ""{Path.Combine(Root, "stubs", "SqlServer", "SampleData.sql")}""") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}
+        server = Process.Start(info)
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() server.Kill()
+        Do
+            Dim line = server.StandardOutput.ReadLine()
+            If line Is Nothing Then Throw New InvalidOperationException("the SQL Server stand-in stopped")
+            If line.StartsWith("listening") Then Exit Do
+        Loop
+        Islemler.Command.Connection.ConnectionString = $"Data Source=127.0.0.1,{port};Initial Catalog=SERVISDB;User ID=sa;Password=QuaveRex.1;Encrypt=False"
+    End Sub
+
+    Private Function FindRoot() As String
+        Dim dir = AppDomain.CurrentDomain.BaseDirectory
+        Do Until File.Exists(Path.Combine(dir, "QuaveRex.slnx"))
+            dir = Path.GetDirectoryName(dir.TrimEnd(Path.DirectorySeparatorChar))
+        Loop
+        Return dir
+    End Function
+
+    ''' <summary>Runs SQL on the test database and gives the first column of the first row.</summary>
+    Public Function Sql(text As String, ParamArray values() As Object) As Object
+        Using connection As New SqlConnection(Islemler.Command.Connection.ConnectionString)
+            connection.Open()
+            Dim command As New SqlCommand(text, connection)
+            For i = 0 To values.Length - 1
+                command.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Return command.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>Answers the next modal dialog of type T that opens, the way a user would.</summary>
+    Public Sub OnDialog(Of T As Form)(answer As Action(Of T))
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialog = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                                   If dialog Is Nothing Then Return
+                                   timer.Stop()
+                                   answer(dialog)
+                               End Sub
+        timer.Start()
+    End Sub
+End Module
