@@ -281,6 +281,7 @@ Partial Public Class FrmAktServis
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
             Me.txtdurum.EditValue = Nothing
+            Goster()
             Me.txtekip.EditValue = Nothing
             Me.txtarac.EditValue = Nothing
             Me.txtcikiskm.EditValue = 0D

@@ -113,11 +113,12 @@ Partial Public Class FrmAktServis
                 Else
                     DR.Close()
                     ' The connection is closed before the modal list opens, so it is not held
-                    ' while the user picks. The recursive call reopens it.
+                    ' while the user picks. The code cell's CellValueChanged reopens it.
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Dim FrmListHizmet As New ObredexForms.FrmListHizmet(True)
                     If FrmListHizmet.ShowDialog() = vbOK Then
-                        UrunGetir(FrmListHizmet.Result(0).HizKod, View)
+                        View.SetFocusedRowCellValue("SERHARPARKOD", FrmListHizmet.Result(0).HizKod)
+                        Exit Sub
                     End If
                 End If
             End If

@@ -201,10 +201,9 @@ JOIN TSERVISAKT ON TSERVIS.SERID = TSERVISAKT.SERAKTSERID WHERE SERAKTSERID=@SER
         Try
             Try
                 If GridView2.FocusedRowHandle >= 0 Then
-                    ' SERAKTSERID is the service ID, not the visit ID, and it is what is returned
-                    ' as AKTID. A null value becomes an empty string, the conversion then throws,
-                    ' and Msg.Hata reports it.
-                    Dim kayitid As Integer = CType(GridView2.GetFocusedRowCellValue("SERAKTSERID").ToString.Trim, Integer)
+                    ' SERAKTID is the visit ID, and it is what is returned as AKTID. A null value
+                    ' becomes an empty string, the conversion then throws, and Msg.Hata reports it.
+                    Dim kayitid As Integer = CType(GridView2.GetFocusedRowCellValue("SERAKTID").ToString.Trim, Integer)
                     Dim evrno As String = GridView2.GetFocusedRowCellValue("SERNO").ToString.Trim
                     Dim carkod As String = GridView2.GetFocusedRowCellValue("SERCARKOD").ToString.Trim
 
@@ -216,7 +215,7 @@ JOIN TSERVISAKT ON TSERVIS.SERID = TSERVISAKT.SERAKTSERID WHERE SERAKTSERID=@SER
                         Exit Sub
                     End If
 
-                    Dim frm As New FrmAktServis(kayitid)
+                    Dim frm As New FrmAktServis(GridView2.GetFocusedRowCellValue("SERAKTSERID"))
                     frm.Eski(kayitid)
                     frm.Show()
                 End If

@@ -19,7 +19,7 @@ Partial Public Class FrmService
             txtilce.Text = ""
             txtadres.Text = ""
             txtaciklama.Text = ""
-            txtoncelikdurumu.SelectedItem = -1
+            txtoncelikdurumu.SelectedIndex = -1
             txtstkkod.Text = ""
             txtstkcins.Text = ""
             txtkayittarih.EditValue = Now

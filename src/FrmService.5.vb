@@ -54,8 +54,8 @@ Partial Public Class FrmService
 
                     Dim frm As New ObredexStokForms.FrmListStk(True)
 
+                    frm.txtAra.Text = txtstkkod.Text.Trim
                     If frm.ShowDialog() = DialogResult.OK Then
-                        frm.txtAra.Text = txtstkkod.Text.Trim
                         GetirStok(frm.Result(0).StkKod)
                     End If
                 End If

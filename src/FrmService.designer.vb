@@ -392,7 +392,7 @@ Partial Class FrmService
         Me.btnyazdir.ImageOptions.LargeImage = CType(resources.GetObject("btnyazdir.ImageOptions.LargeImage"), System.Drawing.Image)
         Me.btnyazdir.ItemShortcut = New DevExpress.XtraBars.BarShortcut(System.Windows.Forms.Keys.F4)
         Me.btnyazdir.Name = "btnyazdir"
-        Me.btnyazdir.Visibility = DevExpress.XtraBars.BarItemVisibility.OnlyInCustomizing
+        Me.btnyazdir.Visibility = DevExpress.XtraBars.BarItemVisibility.Always
         Me.btnyazdir.VisibleInSearchMenu = False
         'BarButtonItem4
         Me.BarButtonItem4.Caption = "Kapat"

@@ -20,25 +20,23 @@ Public Module Program
                       panel.Controls.Add(button)
                   End Sub
         add("Servis Listesi", Function() New FrmListService(False))
-        add("Yeni Servis", Function()
-                               Dim f As New FrmService()
-                               f.Yeni()
-                               Return f
-                           End Function)
+        add("Yeni Servis", Function() Cleared(New FrmService()))
         add("Servis Hareketleri", Function() New FrmListServiceHar(False))
         add("Hareket Parçaları", Function() New FrmListHarPar())
         add("Servis Haritası", Function() New FrmDashboardService())
-        add("Arıza Tanımları", Function()
-                                   Dim f As New FrmArizaTan()
-                                   f.Yeni()
-                                   Return f
-                               End Function)
-        add("Ekip Tanımları", Function() New FrmEkipTan())
+        add("Arıza Tanımları", Function() Cleared(New FrmArizaTan()))
+        add("Ekip Tanımları", Function() Cleared(New FrmEkipTan()))
         add("Araç Tanımları", Function() New FrmAracTan())
         add("Gönderi Tipleri", Function() New FrmGonderiTan())
         add("Servis Kategorileri", Function() New FrmKategoriTan())
-        add("Seri Numaraları", Function() New FrmSeriNoTan())
+        add("Seri Numaraları", Function() Cleared(New FrmSeriNoTan()))
         Return menu
+    End Function
+
+    ''' <summary>Clears a window for a new record, as its callers do before showing it.</summary>
+    Private Function Cleared(form As Object) As Form
+        form.Yeni()
+        Return form
     End Function
 
 End Module

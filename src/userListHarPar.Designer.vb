@@ -408,7 +408,7 @@ Partial Class userListHarPar
         '
         Me.GridColumn25.Caption = "Gönderi Tipi"
         Me.GridColumn25.ColumnEdit = Me.secGonderiTipi
-        Me.GridColumn25.FieldName = "SERAKTEKIP"
+        Me.GridColumn25.FieldName = "SERAKTGONTIP"
         Me.GridColumn25.Name = "GridColumn25"
         Me.GridColumn25.Visible = True
         Me.GridColumn25.VisibleIndex = 3

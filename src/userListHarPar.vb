@@ -38,7 +38,7 @@ Public Class userListHarPar
             Cmd.CommandText = "select * from TSERVISAKT,TSERVIS,TSERVISHARPAR WHERE SERAKTDURUM=" & If(CInt(DurumId) = 0, "SERAKTDURUM", DurumId) & vbCrLf &
                 "AND TSERVIS.SERID=TSERVISAKT.SERAKTSERID AND TSERVISHARPAR.SERHARPARFISID=TSERVISAKT.SERAKTID AND SERID=" &
                 If(CInt(SerId) = 0, "SERID", SerId) & vbCrLf &
-                "ORDER BY SERAKTTARIH" & ChrW(160) & "DESC"
+                "ORDER BY SERAKTTARIH DESC"
 
 
             Dim Da As New SqlClient.SqlDataAdapter(Cmd)
