@@ -359,18 +359,18 @@ VALUES('" & _ID & "',@KOD,@CINS,@BIRIM,'" & Con.DecimalToSting(as_miktar) & "','
 
             For i = 0 To dt.Rows.Count - 1
                 ' A row with an unknown state is still listed but has no icon.
-                Select Case CInt(dt(i)("SERAKTDURUM").ToString)
+                Select Case CInt(dt.Rows(i)("SERAKTDURUM").ToString)
                     Case ObredexCommon.Obredex.Enums.ServiceStates.PlanlamayaAlindi
-                        dt(i)("RESIM") = My.Resources.schedule_64px
+                        dt.Rows(i)("RESIM") = My.Resources.schedule_64px
                     Case ObredexCommon.Obredex.Enums.ServiceStates.Baslandi
-                        dt(i)("RESIM") = My.Resources.Tools_64px
+                        dt.Rows(i)("RESIM") = My.Resources.Tools_64px
                     Case ObredexCommon.Obredex.Enums.ServiceStates.MailGonderildi
-                        dt(i)("RESIM") = My.Resources.administrative_tools_64px
+                        dt.Rows(i)("RESIM") = My.Resources.administrative_tools_64px
                     Case ObredexCommon.Obredex.Enums.ServiceStates.Tamamlandi
-                        dt(i)("RESIM") = My.Resources.Checkmark_64px
+                        dt.Rows(i)("RESIM") = My.Resources.Checkmark_64px
                     Case ObredexCommon.Obredex.Enums.ServiceStates.Arizali
 
-                        dt(i)("RESIM") = My.Resources.cancel_64px
+                        dt.Rows(i)("RESIM") = My.Resources.cancel_64px
                     Case Else
                         Continue For
                 End Select

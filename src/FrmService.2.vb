@@ -92,17 +92,17 @@ Partial Public Class FrmService
                 ' SERAKTDURUM must hold the enum's numeric value as text. A non-numeric value
                 ' throws, the outer Catch reports it, and no timeline is shown. A state outside
                 ' these five cases leaves RESIM as DBNull, so that entry gets no icon.
-                Select Case CType(DTkategoria(index).Item("SERAKTDURUM").ToString, Enums.ServiceStates)
+                Select Case CType(DTkategoria.Rows(index).Item("SERAKTDURUM").ToString, Enums.ServiceStates)
                     Case Enums.ServiceStates.Talep
-                        DTkategoria(index).Item("RESIM") = My.Resources.schedule_64px
+                        DTkategoria.Rows(index).Item("RESIM") = My.Resources.schedule_64px
                     Case Enums.ServiceStates.Servis
-                        DTkategoria(index).Item("RESIM") = My.Resources.Tools_64px
+                        DTkategoria.Rows(index).Item("RESIM") = My.Resources.Tools_64px
                     Case Enums.ServiceStates.Yaniginda
-                        DTkategoria(index).Item("RESIM") = My.Resources.administrative_tools_64px
+                        DTkategoria.Rows(index).Item("RESIM") = My.Resources.administrative_tools_64px
                     Case Enums.ServiceStates.Kapali
-                        DTkategoria(index).Item("RESIM") = My.Resources.Checkmark_64px
+                        DTkategoria.Rows(index).Item("RESIM") = My.Resources.Checkmark_64px
                     Case Enums.ServiceStates.Iptal
-                        DTkategoria(index).Item("RESIM") = My.Resources.cancel_64px
+                        DTkategoria.Rows(index).Item("RESIM") = My.Resources.cancel_64px
                 End Select
             Next
 

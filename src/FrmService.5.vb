@@ -395,9 +395,9 @@ WHERE CARKOD + ' ' + CARUNVAN LIKE '%' + @ARA + '%'"
 
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
-                    Dim ax As String = dt(0)("STKKOD").ToString.Trim
-                    Dim az As String = dt(0)("SERINO").ToString.Trim
-                    Dim bx As String = dt(0)("STKCINS").ToString.Trim
+                    Dim ax As String = dt.Rows(0)("STKKOD").ToString.Trim
+                    Dim az As String = dt.Rows(0)("SERINO").ToString.Trim
+                    Dim bx As String = dt.Rows(0)("STKCINS").ToString.Trim
 
                     ' The serial and name are assigned after GetirStok, so the row's values are
                     ' what remain in the fields.
@@ -432,9 +432,9 @@ WHERE CARKOD + ' ' + CARUNVAN LIKE '%' + @ARA + '%'"
                     da.Fill(dt)
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     If dt.Rows.Count = 1 Then
-                        Dim ax As String = dt(0)("CARKOD").ToString.Trim
-                        Dim axx As String = dt(0)("STKKOD").ToString.Trim
-                        Dim adr As String = dt(0)("STKCINS").ToString.Trim
+                        Dim ax As String = dt.Rows(0)("CARKOD").ToString.Trim
+                        Dim axx As String = dt.Rows(0)("STKKOD").ToString.Trim
+                        Dim adr As String = dt.Rows(0)("STKCINS").ToString.Trim
 
                         If axx <> "" Then
                             GetirStok(axx)
