@@ -43,7 +43,7 @@ INSERT INTO HIZMET (HIZKOD, HIZADI, HIZBIRIM, HIZBRMFIYAT, HIZFIYDOVKOD, HIZGENK
 ('SRV-YOL', N'Yol Ücreti', 'ADET', 500.00, 'TL', 1),
 ('SRV-BKM', N'Periyodik Bakım', 'ADET', 100.00, 'EUR', 1);
 
-INSERT INTO DOVIZ (DOVKOD, DOVADI) VALUES ('TL', N'Türk Lirası'), ('USD', N'Amerikan Doları'), ('EUR', 'Euro');
+INSERT INTO DOVIZ (DOVKOD, DOVADI) VALUES ('TL', N'Türk Lirası'), ('USD', N'Amerikan Doları'), ('EURO', 'Euro');
 
 INSERT INTO BOLGE (BOLGEULKE, BOLGEIL, BOLGEILCE) VALUES
 (N'Türkiye', N'Ankara', N'Çankaya'),

@@ -12,7 +12,9 @@ Imports ObredexCommon.Obredex.Editors
 ''' </summary>
 Public Module TestServer
     Private server As Process
-    Public ReadOnly Property Root As String = FindRoot()
+    Public ReadOnly Property Root As String = Path.GetFullPath(GetType(TestServer).Assembly.
+        GetCustomAttributes(GetType(Reflection.AssemblyMetadataAttribute), False).Cast(Of Reflection.AssemblyMetadataAttribute)().
+        First(Function(a) a.Key = "Root").Value)
 
     Public Sub Start()
         Messages.Answer = Function(text) DialogResult.OK
@@ -23,7 +25,9 @@ Public Module TestServer
         Dim port = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
         listener.Stop()
         Dim data = Path.Combine(Path.GetTempPath(), "quaverex-tests-" & Guid.NewGuid().ToString("N"))
-        Dim dll = Directory.GetFiles(Path.Combine(Root, "stubs", "SqlServer", "bin"), "SqlServer.dll", SearchOption.AllDirectories).
+        ' Built beside the tests: in its own bin folder, or in the same artifacts folder as they are.
+        Dim dll = {Path.Combine(Root, "stubs", "SqlServer", "bin"), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "SqlServer")}.
+            Where(AddressOf Directory.Exists).SelectMany(Function(d) Directory.GetFiles(d, "SqlServer.dll", SearchOption.AllDirectories)).
             OrderByDescending(Function(f) File.GetLastWriteTime(f)).First()
         Dim info As New ProcessStartInfo("dotnet", $"""{dll}"" --port {port} --data ""{data}"" --schema ""{Path.Combine(Root, "src", "Database")}"" --sample ""{Path.Combine(Root, "stubs", "SqlServer", "SampleData.sql")}""") With {
             .UseShellExecute = False, .RedirectStandardOutput = True}
@@ -36,14 +40,6 @@ Public Module TestServer
         Loop
         Islemler.Command.Connection.ConnectionString = $"Data Source=127.0.0.1,{port};Initial Catalog=SERVISDB;User ID=sa;Password=QuaveRex.1;Encrypt=False"
     End Sub
-
-    Private Function FindRoot() As String
-        Dim dir = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(dir, "QuaveRex.slnx"))
-            dir = Path.GetDirectoryName(dir.TrimEnd(Path.DirectorySeparatorChar))
-        Loop
-        Return dir
-    End Function
 
     ''' <summary>Runs SQL on the test database and gives the first column of the first row.</summary>
     Public Function Sql(text As String, ParamArray values() As Object) As Object
