@@ -11,7 +11,7 @@ Imports ObredexCommon.Obredex.Editors
 ''' are answered here: OK unless a test says otherwise.
 ''' </summary>
 Public Module TestServer
-    Private server As Process
+    Private server, geocoder As Process
     Public ReadOnly Property Root As String = Path.GetFullPath(GetType(TestServer).Assembly.
         GetCustomAttributes(GetType(Reflection.AssemblyMetadataAttribute), False).Cast(Of Reflection.AssemblyMetadataAttribute)().
         First(Function(a) a.Key = "Root").Value)
@@ -25,21 +25,32 @@ Public Module TestServer
         Dim port = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
         listener.Stop()
         Dim data = Path.Combine(Path.GetTempPath(), "quaverex-tests-" & Guid.NewGuid().ToString("N"))
-        ' Built beside the tests: in its own bin folder, or in the same artifacts folder as they are.
-        Dim dll = {Path.Combine(Root, "stubs", "SqlServer", "bin"), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "SqlServer")}.
-            Where(AddressOf Directory.Exists).SelectMany(Function(d) Directory.GetFiles(d, "SqlServer.dll", SearchOption.AllDirectories)).
-            OrderByDescending(Function(f) File.GetLastWriteTime(f)).First()
-        Dim info As New ProcessStartInfo("dotnet", $"""{dll}"" --port {port} --data ""{data}"" --schema ""{Path.Combine(Root, "src", "Database")}"" --sample ""{Path.Combine(Root, "stubs", "SqlServer", "SampleData.sql")}""") With {
-            .UseShellExecute = False, .RedirectStandardOutput = True}
-        server = Process.Start(info)
-        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() server.Kill()
-        Do
-            Dim line = server.StandardOutput.ReadLine()
-            If line Is Nothing Then Throw New InvalidOperationException("the SQL Server stand-in stopped")
-            If line.StartsWith("listening") Then Exit Do
-        Loop
+        server = StartStandIn("SqlServer", port, $"--data ""{data}"" --schema ""{Path.Combine(Root, "src", "Database")}"" --sample ""{Path.Combine(Root, "stubs", "SqlServer", "SampleData.sql")}""")
         Islemler.Command.Connection.ConnectionString = $"Data Source=127.0.0.1,{port};Initial Catalog=SERVISDB;User ID=sa;Password=QuaveRex.1;Encrypt=False"
     End Sub
+
+    ''' <summary>Starts the geocoder stand-in once, where the NominatimUrl setting points.</summary>
+    Public Sub StartGeocoder()
+        If geocoder Is Nothing Then geocoder = StartStandIn("Geocoder", New Uri(Configuration.ConfigurationManager.AppSettings("NominatimUrl")).Port,
+                                                            $"--places ""{Path.Combine(Root, "stubs", "Geocoder", "places.txt")}""")
+    End Sub
+
+    ''' <summary>Starts a stand-in program on a loopback port and waits until it listens.</summary>
+    Private Function StartStandIn(name As String, port As Integer, arguments As String) As Process
+        ' Built beside the tests: in its own bin folder, or in the same artifacts folder as they are.
+        Dim dll = {Path.Combine(Root, "stubs", name, "bin"), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", name)}.
+            Where(AddressOf Directory.Exists).SelectMany(Function(d) Directory.GetFiles(d, name & ".dll", SearchOption.AllDirectories)).
+            OrderByDescending(Function(f) File.GetLastWriteTime(f)).First()
+        Dim started = Process.Start(New ProcessStartInfo("dotnet", $"""{dll}"" --port {port} {arguments}") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True})
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() started.Kill()
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() started.Kill()
+        Do
+            Dim line = started.StandardOutput.ReadLine()
+            If line Is Nothing Then Throw New InvalidOperationException($"the {name} stand-in stopped")
+            If line.StartsWith("listening") Then Return started
+        Loop
+    End Function
 
     ''' <summary>Runs SQL on the test database and gives the first column of the first row.</summary>
     Public Function Sql(text As String, ParamArray values() As Object) As Object
