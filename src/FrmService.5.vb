@@ -457,11 +457,11 @@ WHERE CARKOD + ' ' + CARUNVAN LIKE '%' + @ARA + '%'"
 
 
     ''' <summary>
-    ''' Editing the serial clears the changed flag that the other fields set.
+    ''' Editing the serial marks the form as changed, like the other fields.
     ''' </summary>
     Private Sub txtSeriNo_TextChanged(sender As Object, e As EventArgs) Handles txtSeriNo.TextChanged
         Try
-            Bekle = False
+            Bekle = True
         Catch ex As Exception
 
         End Try

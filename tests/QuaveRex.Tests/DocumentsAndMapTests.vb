@@ -56,7 +56,8 @@ Public Class DocumentsAndMapTests
         Using form As New QuaveRex.FrmDashboardService()
             form.Show()
             Dim until = Date.Now.AddSeconds(30)
-            Do While form.VectorItemsLayer1.Data Is Nothing AndAlso Date.Now < until
+            ' The pins and the centre come together once every address has been looked up.
+            Do While form.MapControl1.ZoomLevel <> 6 AndAlso Date.Now < until
                 Application.DoEvents()
                 Threading.Thread.Sleep(20)
             Loop

@@ -20,10 +20,7 @@ Public Module TestServer
         Messages.Answer = Function(text) DialogResult.OK
         Messages.Said.Clear()
         If server IsNot Nothing Then Return
-        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        listener.Start()
-        Dim port = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
-        listener.Stop()
+        Dim port = FreePort()
         Dim data = Path.Combine(Path.GetTempPath(), "quaverex-tests-" & Guid.NewGuid().ToString("N"))
         server = StartStandIn("SqlServer", port, $"--data ""{data}"" --schema ""{Path.Combine(Root, "src", "Database")}"" --sample ""{Path.Combine(Root, "stubs", "SqlServer", "SampleData.sql")}""")
         Islemler.Command.Connection.ConnectionString = $"Data Source=127.0.0.1,{port};Initial Catalog=SERVISDB;User ID=sa;Password=QuaveRex.1;Encrypt=False"
@@ -34,6 +31,13 @@ Public Module TestServer
         If geocoder Is Nothing Then geocoder = StartStandIn("Geocoder", New Uri(Configuration.ConfigurationManager.AppSettings("NominatimUrl")).Port,
                                                             $"--places ""{Path.Combine(Root, "stubs", "Geocoder", "places.txt")}""")
     End Sub
+
+    Private Function FreePort() As Integer
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        FreePort = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
+        listener.Stop()
+    End Function
 
     ''' <summary>Starts a stand-in program on a loopback port and waits until it listens.</summary>
     Private Function StartStandIn(name As String, port As Integer, arguments As String) As Process
