@@ -202,6 +202,7 @@ Partial Public Class FrmAktServis
     Private Sub txtdurum_EditValueChanged(sender As Object, e As EventArgs) Handles txtdurum.EditValueChanged
         Try
             Goster()
+            Bekle = True
         Catch ex As Exception
 
         End Try

@@ -211,11 +211,10 @@ SERAKTSERSAAT=@SERAKTSERSAAT,SERAKTMAKSAAT=@SERAKTMAKSAAT,SERAKTACIKLAMA=@SERAKT
 SERAKTSONKULKOD=@SERAKTSONKULKOD,SERAKTSONTAR=@SERAKTSONTAR WHERE SERAKTID='" & _ID & "'"
                     cmd.ExecuteNonQuery()
 
-                    ' The existing parts are removed and the grid is written back in full, so the
-                    ' grid is the complete list. If GroupControl1 is disabled, the loop below is
-                    ' skipped and an updated activity keeps no parts.
+                    ' While GroupControl1 is enabled the existing parts are removed and the grid is
+                    ' written back in full, so the grid is the complete list. Otherwise they stay.
                     cmd.CommandText = "DELETE FROM TSERVISHARPAR WHERE SERHARPARFISID='" & _ID & "'"
-                    cmd.ExecuteNonQuery()
+                    If GroupControl1.Enabled Then cmd.ExecuteNonQuery()
 
                 End If
                 ' Parts are written only while the parts group is enabled, which is in Tamamlandi

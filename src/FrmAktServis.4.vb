@@ -22,6 +22,7 @@ Partial Public Class FrmAktServis
         Try
 
             Dim View As DevExpress.XtraGrid.Views.Grid.GridView = TryCast(sender, DevExpress.XtraGrid.Views.Grid.GridView)
+            Bekle = True
             If e.Column.FieldName = "SERHARPARKOD" Then
                 If e.value.ToString() = "" Then
                 Else

@@ -810,7 +810,7 @@ Namespace DevExpress.XtraGrid.Views.Tile
                     Dim w = If(colX.Count > 1, colX(1) - 4, bounds.Height - 4)
                     g.DrawImage(img, New Rectangle(x, 2, w, bounds.Height - 4))
                 Else
-                    Dim text = If(el.Text <> "", el.Text, If(el.Column Is Nothing, "", el.Column.DisplayText(value)))
+                    Dim text = If(el.Column Is Nothing, el.Text, el.Column.DisplayText(value))
                     Dim fnt = If(el.Appearance.Normal.Font, SystemFonts.DefaultFont)
                     Dim fore = If(handle = focused AndAlso Not Appearance.ItemFocused.ForeColor.IsEmpty, Appearance.ItemFocused.ForeColor,
                                   If(el.Appearance.Normal.ForeColor.IsEmpty, SystemColors.ControlText, el.Appearance.Normal.ForeColor))

@@ -102,6 +102,7 @@ Namespace ObredexStokForms
 
         Public Sub New()
             Text = "Depo Talep"
+            txtEvrNo.Properties.Buttons.Add(New DevExpress.XtraEditors.Controls.EditorButton())
             Controls.Add(txtEvrNo)
         End Sub
 
