@@ -140,7 +140,9 @@ Public Class VisitListsTests
     Public Sub SerialButtonOfTheRequestFormPicksASerial()
         Dim seri = Code("SN")
         Serial("120.002", "POMPA-20", Code("SN"))
-        Serial("120.001", "KMP-100", seri)
+        Dim car = Code("CAR")
+        TestServer.Sql("INSERT INTO CARKART (CARKOD, CARUNVAN, CARCALFLAG, CARYAZADRNO) VALUES (@p0, @p1, 1, 1)", car, "Unvan " & car)
+        Serial(car, "KMP-100", seri)
         Using s As New FrmService()
             s.Yeni()
             s.Show()
@@ -153,7 +155,7 @@ Public Class VisitListsTests
                                                 End Sub)
             s.txtSeriNo.PerformClick(0)
             Assert.Equal(1, listed)
-            Assert.Equal({seri, "KMP-100", "Cins KMP-100", "120.001"}, {s.txtSeriNo.Text, s.txtstkkod.Text, s.txtstkcins.Text, s.txtCarKod.Text})
+            Assert.Equal({seri, "KMP-100", "Cins KMP-100", car}, {s.txtSeriNo.Text, s.txtstkkod.Text, s.txtstkcins.Text, s.txtCarKod.Text})
         End Using
     End Sub
 
