@@ -428,7 +428,7 @@ Public Class FrmEkipTan
             If Bekle Then
                 If Msg.Sor(Msg.AskAdd, True) = DialogResult.OK Then Else Exit Sub
             End If
-            txtgorev.EditValue = Nothing
+            txtgorev.EditValue = ""
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             Dim kom As New SqlClient.SqlCommand

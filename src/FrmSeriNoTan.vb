@@ -56,13 +56,13 @@ Public Class FrmSeriNoTan
             cmd.Connection = Baglan
             ' The table is reached through the database named by Islemler.SirketName; ".." selects
             ' that database's default schema.
-            cmd.CommandText = "SELECT COUNT(*) FROM " & Islemler.SirketName & "..TSERVISTANSERINO WHERE SERINO=@SERINO"
+            cmd.CommandText = "SELECT COUNT(*) FROM " & Islemler.SirketName & "..TSERVISTANSERINO WHERE SERINO=@SERINO AND ID<>@ID"
             cmd.Parameters.AddWithValue("@SERINO", txtSeriNo.Text.Trim)
+            cmd.Parameters.AddWithValue("@ID", txtId.Text.Trim)
 
             Dim result As Integer = CInt(cmd.ExecuteScalar())
 
-            ' Any row that already holds this serial number stops the save, whatever the value of
-            ' Id.
+            ' Any other row that already holds this serial number stops the save.
             If result > 0 Then
                 Msg.Mesaj("Seri Numarası Daha Önce Tanımlanmış!", True)
                 txtSeriNo.Focus()

@@ -65,9 +65,9 @@ INSERT INTO OZKOD (OZKODMODUL, OZKODSIRA, OZKOD, OZKODACIKLAMA) VALUES
 (40, 3, 'SZL-A', N'Yıllık Bakım Sözleşmesi'),
 (40, 4, 'TELEFON', N'Telefon'),
 (40, 5, 'KURUMSAL', N'Kurumsal Müşteri'),
-(42, 1, 'KOMPRESOR', N'Kompresörler'),
-(42, 2, 'MEKANIK', N'Mekanik Arıza'),
-(42, 3, 'ACIL', N'Acil');
+(42, 11, 'KOMPRESOR', N'Kompresörler'),
+(42, 12, 'MEKANIK', N'Mekanik Arıza'),
+(42, 13, 'ACIL', N'Acil');
 
 INSERT INTO SIPFISTIP (FISTIPNO, FISTIPADI, FISTIPCINS) VALUES
 (1, N'Satış Siparişi', 2),

@@ -1,0 +1,593 @@
+Imports System.IO
+Imports DevExpress.XtraGrid.Views.Grid
+Imports ObredexCommon.Obredex.Editors
+Imports ObredexCariForms
+Imports ObredexForms
+Imports ObredexStokForms
+
+''' <summary>Issue 9: the six definition windows, each opened from the start's menu.</summary>
+Public Class DefinitionTests
+    Public Sub New()
+        TestServer.Start()
+    End Sub
+
+    ''' <summary>Opens a window by clicking its button in the start's menu.</summary>
+    Private Shared Function Open(Of T As Form)(caption As String) As T
+        Using menu = QuaveRex.Program.MenuForm()
+            menu.Show()
+            menu.Controls(0).Controls.OfType(Of Button)().First(Function(b) b.Text = caption).PerformClick()
+            Application.DoEvents()
+        End Using
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    ''' <summary>Focuses the row whose field holds value; -1 when the list doesn't show it.</summary>
+    Private Shared Function Focus(view As GridView, field As String, value As Object) As Integer
+        For h = 0 To view.DataRowCount - 1
+            If Equals(view.GetRowCellValue(h, field)?.ToString(), value.ToString()) Then view.FocusedRowHandle = h : Return h
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>Answers every question with OK or Cancel, and forgets what was said.</summary>
+    Private Shared Sub Answer(ok As Boolean)
+        Messages.Answer = Function(t) If(ok, DialogResult.OK, DialogResult.Cancel)
+        Messages.Said.Clear()
+    End Sub
+
+    ''' <summary>Clicks an export button and saves the list through the export dialog; gives the file's text.</summary>
+    Private Shared Function Export(click As Action) As String
+        click()
+        Dim dialog = Application.OpenForms.OfType(Of FrmExport)().Last()
+        Dim file = Path.GetTempFileName()
+        dialog.txtDosya.Text = file
+        dialog.btnTamam.PerformClick()
+        Return IO.File.ReadAllText(file)
+    End Function
+
+    Private Shared Function Count(table As String, where As String, ParamArray values() As Object) As Integer
+        Return CInt(TestServer.Sql("SELECT COUNT(*) FROM " & table & " WHERE " & where, values))
+    End Function
+
+    ' ---------------------------------------------------------------- FrmAracTan (vehicles)
+
+    <Fact>
+    Public Sub AracListsSavesLoadsAndUpdates()
+        TestServer.Sql("INSERT INTO TSERVISTANARAC (SERARACPLAKA, SERARACMARKA) VALUES ('06 DEF 901', 'Ford')")
+        Using f = Open(Of FrmAracTan)("Araç Tanımları")
+            Assert.True(Focus(f.GridView1, "SERARACPLAKA", "06 DEF 901") >= 0)
+            f.txtplaka.Text = " 06 DEF 902 " : f.txtmarka.Text = "Fiat" : f.txtmodelyili.Text = "2020"
+            f.BarButtonItem1.PerformClick()
+            Assert.Equal({"Kayıt Edilsin mi ?", "Kayıt Edildi ..."}, Messages.Said)
+            Assert.Equal(1, Count("TSERVISTANARAC", "SERARACPLAKA='06 DEF 902' AND SERARACMARKA='Fiat'"))
+            Assert.Equal("", f.txtplaka.Text)
+            Focus(f.GridView1, "SERARACPLAKA", "06 DEF 902")
+            f.GridControl1.PerformDoubleClick()
+            Assert.Equal(("Fiat", "2020", True), (f.txtmarka.Text, f.txtmodelyili.Text, f.btnSil.Enabled))
+            f.txtmarka.Text = "Fiat Doblo"
+            f.BarButtonItem1.PerformClick()
+            Assert.Equal(1, Count("TSERVISTANARAC", "SERARACPLAKA='06 DEF 902' AND SERARACMARKA='Fiat Doblo'"))
+            Assert.Equal(1, Count("TSERVISTANARAC", "SERARACPLAKA='06 DEF 902'"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AracNewAsksAndClears()
+        Using f = Open(Of FrmAracTan)("Araç Tanımları")
+            f.txtplaka.Text = "06 DEF 903"
+            Answer(False)
+            f.BarButtonItem2.PerformClick()
+            Assert.Equal("06 DEF 903", f.txtplaka.Text)
+            Answer(True)
+            f.BarButtonItem2.PerformClick()
+            Assert.Equal({"Kaydedilmemiş Değişiklikler Var, Yeni Kayıt Açılsın mı ?"}, Messages.Said)
+            Assert.Equal("", f.txtplaka.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AracDeletesAfterAsking()
+        TestServer.Sql("INSERT INTO TSERVISTANARAC (SERARACPLAKA) VALUES ('06 DEF 904')")
+        Using f = Open(Of FrmAracTan)("Araç Tanımları")
+            Focus(f.GridView1, "SERARACPLAKA", "06 DEF 904")
+            f.GridControl1.PerformDoubleClick()
+            Answer(False)
+            f.btnSil.PerformClick()
+            Assert.Equal(1, Count("TSERVISTANARAC", "SERARACPLAKA='06 DEF 904'"))
+            Answer(True)
+            f.btnSil.PerformClick()
+            Assert.Equal({"Kayıt Silinsin mi ?", "Kayıt Silindi ..."}, Messages.Said)
+            Assert.Equal(0, Count("TSERVISTANARAC", "SERARACPLAKA='06 DEF 904'"))
+            Assert.Equal(-1, Focus(f.GridView1, "SERARACPLAKA", "06 DEF 904"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AracExportsItsList()
+        TestServer.Sql("INSERT INTO TSERVISTANARAC (SERARACPLAKA) VALUES ('06 DEF 905')")
+        Using f = Open(Of FrmAracTan)("Araç Tanımları")
+            Assert.Contains("06 DEF 905", Export(Sub() f.GroupControl2.PerformButtonClick(0)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AracRefusesNoPlateADuplicatePlateAndDeletingAVehicleInUse()
+        TestServer.Sql("INSERT INTO TSERVISTANARAC (SERARACPLAKA) VALUES ('06 DEF 906')")
+        Dim id = TestServer.Sql("SELECT SERARACID FROM TSERVISTANARAC WHERE SERARACPLAKA='06 DEF 906'")
+        TestServer.Sql("INSERT INTO TSERVISAKT (SERAKTSERID, SERAKTARAC) VALUES (0, @p0)", id)
+        Using f = Open(Of FrmAracTan)("Araç Tanımları")
+            Dim before = Count("TSERVISTANARAC", "1=1")
+            f.txtmarka.Text = "Opel"
+            f.BarButtonItem1.PerformClick()
+            f.txtplaka.Text = "06DEF906"
+            f.BarButtonItem1.PerformClick()
+            Assert.Equal({"Lütfen Araç Plakası Giriniz ...", "Kayıt Edilsin mi ?", "Plaka Daha Önce Tanımlanmış ..."}, Messages.Said)
+            Assert.Equal(before, Count("TSERVISTANARAC", "1=1"))
+            Focus(f.GridView1, "SERARACPLAKA", "06 DEF 906")
+            f.GridControl1.PerformDoubleClick()
+            Messages.Said.Clear()
+            f.btnSil.PerformClick()
+            Assert.Equal({"06 DEF 906 Plakalı Araç Serviste Kullanılmaktadır, Silinemez ..."}, Messages.Said)
+            Assert.Equal(1, Count("TSERVISTANARAC", "SERARACID=@p0", id))
+        End Using
+    End Sub
+
+    ' ---------------------------------------------------------------- FrmGonderiTan (shipment types)
+
+    <Fact>
+    Public Sub GonderiListsSavesLoadsAndUpdates()
+        TestServer.Sql("INSERT INTO TSERVISGONTIP (GONTIPACIKLAMA) VALUES ('Kargo G1')")
+        Using f = Open(Of FrmGonderiTan)("Gönderi Tipleri")
+            Assert.True(Focus(f.GridView1, "GONTIPACIKLAMA", "Kargo G1") >= 0)
+            f.txtaciklama.Text = "Kurye G2"
+            f.btnKaydet.PerformClick()
+            Assert.Equal({"Kayıt Edilsin mi ?", "Kayıt Edildi ..."}, Messages.Said)
+            Assert.Equal(1, Count("TSERVISGONTIP", "GONTIPACIKLAMA='Kurye G2'"))
+            Focus(f.GridView1, "GONTIPACIKLAMA", "Kurye G2")
+            f.GridControl1.PerformDoubleClick()
+            Assert.True(f.btnSil.Enabled)
+            f.txtaciklama.Text = "Kurye G3"
+            f.btnKaydet.PerformClick()
+            Assert.Equal(0, Count("TSERVISGONTIP", "GONTIPACIKLAMA='Kurye G2'"))
+            Assert.Equal(1, Count("TSERVISGONTIP", "GONTIPACIKLAMA='Kurye G3'"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GonderiNewAndCloseAskWithUnsavedChanges()
+        Dim f = Open(Of FrmGonderiTan)("Gönderi Tipleri")
+        f.txtaciklama.Text = "Elden G4"
+        Answer(False)
+        f.btnYeni.PerformClick()
+        f.btnKapat.PerformClick()
+        Assert.True(f.Visible)
+        Assert.Equal("Elden G4", f.txtaciklama.Text)
+        Answer(True)
+        f.btnYeni.PerformClick()
+        Assert.Equal("", f.txtaciklama.Text)
+        f.btnKapat.PerformClick()
+        Assert.Equal({"Kaydedilmemiş Değişiklikler Var, Yeni Kayıt Açılsın mı ?"}, Messages.Said)
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub GonderiDeletesAfterAsking()
+        TestServer.Sql("INSERT INTO TSERVISGONTIP (GONTIPACIKLAMA) VALUES ('Kargo G5')")
+        Using f = Open(Of FrmGonderiTan)("Gönderi Tipleri")
+            Focus(f.GridView1, "GONTIPACIKLAMA", "Kargo G5")
+            f.GridControl1.PerformDoubleClick()
+            Answer(False)
+            f.btnSil.PerformClick()
+            Assert.Equal(1, Count("TSERVISGONTIP", "GONTIPACIKLAMA='Kargo G5'"))
+            Answer(True)
+            f.btnSil.PerformClick()
+            Assert.Equal({"Kayıt Silinsin mi ?", "Kayıt Silindi ..."}, Messages.Said)
+            Assert.Equal(0, Count("TSERVISGONTIP", "GONTIPACIKLAMA='Kargo G5'"))
+            Assert.Equal(-1, Focus(f.GridView1, "GONTIPACIKLAMA", "Kargo G5"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GonderiExportsItsList()
+        TestServer.Sql("INSERT INTO TSERVISGONTIP (GONTIPACIKLAMA) VALUES ('Kargo G6')")
+        Using f = Open(Of FrmGonderiTan)("Gönderi Tipleri")
+            Assert.Contains("Kargo G6", Export(Sub() f.GroupControl2.PerformButtonClick(0)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GonderiRefusesNoDescriptionAndDeletingATypeInUse()
+        TestServer.Sql("INSERT INTO TSERVISGONTIP (GONTIPACIKLAMA) VALUES ('Kargo G7')")
+        Dim id = TestServer.Sql("SELECT GONTIPID FROM TSERVISGONTIP WHERE GONTIPACIKLAMA='Kargo G7'")
+        TestServer.Sql("INSERT INTO TSERVISAKT (SERAKTSERID, SERAKTGONTIP) VALUES (0, @p0)", id)
+        Using f = Open(Of FrmGonderiTan)("Gönderi Tipleri")
+            Dim before = Count("TSERVISGONTIP", "1=1")
+            f.btnKaydet.PerformClick()
+            Assert.Equal(before, Count("TSERVISGONTIP", "1=1"))
+            Focus(f.GridView1, "GONTIPACIKLAMA", "Kargo G7")
+            f.GridControl1.PerformDoubleClick()
+            f.btnSil.PerformClick()
+            Assert.Equal({"Lütfen Gönderi Tipi Açıklaması Giriniz ...", "Silmek İstediğiniz Gönderi Tipi Mevcut Bir Aktivite'de Kullanılmaktadır, Silinemez ..."}, Messages.Said)
+            Assert.Equal(1, Count("TSERVISGONTIP", "GONTIPID=@p0", id))
+        End Using
+    End Sub
+
+    ' ---------------------------------------------------------------- FrmKategoriTan (request categories)
+
+    <Fact>
+    Public Sub KategoriListsSavesLoadsAndUpdates()
+        TestServer.Sql("INSERT INTO TSERVISTANTIP (SERTIPACIKLAMA, SERTIPTIPI) VALUES ('Montaj K1', 1)")
+        Using f = Open(Of FrmKategoriTan)("Servis Kategorileri")
+            Assert.True(Focus(f.GridView1, "SERTIPACIKLAMA", "Montaj K1") >= 0)
+            f.txtaciklama.Text = "Bakım K2"
+            f.btnKaydet.PerformClick()
+            Assert.Equal({"Kayıt Edilsin mi ?", "Kayıt Edildi ..."}, Messages.Said)
+            Assert.Equal(1, Count("TSERVISTANTIP", "SERTIPACIKLAMA='Bakım K2' AND SERTIPTIPI=1"))
+            Focus(f.GridView1, "SERTIPACIKLAMA", "Bakım K2")
+            f.GridControl1.PerformDoubleClick()
+            Assert.True(f.btnSil.Enabled)
+            f.txtaciklama.Text = "Bakım K3"
+            f.btnKaydet.PerformClick()
+            Assert.Equal(0, Count("TSERVISTANTIP", "SERTIPACIKLAMA='Bakım K2'"))
+            Assert.Equal(1, Count("TSERVISTANTIP", "SERTIPACIKLAMA='Bakım K3'"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub KategoriNewAndCloseAskWithUnsavedChanges()
+        Dim f = Open(Of FrmKategoriTan)("Servis Kategorileri")
+        f.txtaciklama.Text = "Arıza K4"
+        Answer(False)
+        f.btnYeni.PerformClick()
+        f.btnKapat.PerformClick()
+        Assert.True(f.Visible)
+        Answer(True)
+        f.btnYeni.PerformClick()
+        Assert.Equal("", f.txtaciklama.Text)
+        f.btnKapat.PerformClick()
+        Assert.Equal({"Kaydedilmemiş Değişiklikler Var, Yeni Kayıt Açılsın mı ?"}, Messages.Said)
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub KategoriDeletesAfterAsking()
+        TestServer.Sql("INSERT INTO TSERVISTANTIP (SERTIPACIKLAMA, SERTIPTIPI) VALUES ('Montaj K5', 1)")
+        Using f = Open(Of FrmKategoriTan)("Servis Kategorileri")
+            Focus(f.GridView1, "SERTIPACIKLAMA", "Montaj K5")
+            f.GridControl1.PerformDoubleClick()
+            Answer(False)
+            f.btnSil.PerformClick()
+            Assert.Equal(1, Count("TSERVISTANTIP", "SERTIPACIKLAMA='Montaj K5'"))
+            Answer(True)
+            f.btnSil.PerformClick()
+            Assert.Equal({"Kayıt Silinsin mi ?", "Kayıt Silindi ..."}, Messages.Said)
+            Assert.Equal(0, Count("TSERVISTANTIP", "SERTIPACIKLAMA='Montaj K5'"))
+            Assert.Equal(-1, Focus(f.GridView1, "SERTIPACIKLAMA", "Montaj K5"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub KategoriExportsItsList()
+        TestServer.Sql("INSERT INTO TSERVISTANTIP (SERTIPACIKLAMA, SERTIPTIPI) VALUES ('Montaj K6', 1)")
+        Using f = Open(Of FrmKategoriTan)("Servis Kategorileri")
+            Assert.Contains("Montaj K6", Export(Sub() f.GroupControl2.PerformButtonClick(0)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub KategoriRefusesNoDescriptionAndDeletingACategoryInUse()
+        TestServer.Sql("INSERT INTO TSERVISTANTIP (SERTIPACIKLAMA, SERTIPTIPI) VALUES ('Montaj K7', 1)")
+        Dim id = TestServer.Sql("SELECT SERTIPID FROM TSERVISTANTIP WHERE SERTIPACIKLAMA='Montaj K7'")
+        TestServer.Sql("INSERT INTO TSERVIS (SERNO, SERKATEGORI) VALUES ('K7', @p0)", id)
+        Using f = Open(Of FrmKategoriTan)("Servis Kategorileri")
+            Dim before = Count("TSERVISTANTIP", "1=1")
+            f.btnKaydet.PerformClick()
+            Assert.Equal(before, Count("TSERVISTANTIP", "1=1"))
+            Focus(f.GridView1, "SERTIPACIKLAMA", "Montaj K7")
+            f.GridControl1.PerformDoubleClick()
+            f.btnSil.PerformClick()
+            Assert.Equal({"Lütfen Kategori Açıklaması Giriniz ...", "Mevcutta Bir Serviste Kullanılmaktadır, Silinemez ..."}, Messages.Said)
+            Assert.Equal(1, Count("TSERVISTANTIP", "SERTIPID=@p0", id))
+        End Using
+    End Sub
+
+    ''' <summary>Answers the next picker of type T with the row whose field holds value, after click opens it.</summary>
+    Private Shared Sub Pick(Of T As FrmListBase)(field As String, value As String, click As Action)
+        TestServer.OnDialog(Of T)(Sub(d)
+                                      If Focus(d.GridView1, field, value) < 0 Then d.Close() Else d.btnSec.PerformClick()
+                                  End Sub)
+        click()
+    End Sub
+
+    ' ---------------------------------------------------------------- FrmEkipTan (teams)
+
+    ''' <summary>Picks a user in the member box and confirms it, as the user adds a member.</summary>
+    Private Shared Sub AddMember(f As FrmEkipTan, kulKod As String)
+        f.txtPersonel.EditValue = kulKod
+        f.btnOnay.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub EkipSavesATeamWithItsMembersLoadsAndUpdatesIt()
+        Using f = Open(Of FrmEkipTan)("Ekip Tanımları")
+            f.txtAciklama.Text = "Ekip E1"
+            f.txtPersonel.EditValue = "AHMET"
+            Assert.Equal("Teknik Servis", f.txtgorev.Text)
+            f.btnOnay.PerformClick()
+            AddMember(f, "AYSE")
+            f.btn_Kaydet.PerformClick()
+            Assert.Equal({"Kayıt Edilsin mi ?", "Kayıt Edildi ..."}, Messages.Said)
+            Dim id = TestServer.Sql("SELECT EKIPID FROM TSERVISEKIP WHERE EKIPACIK='Ekip E1'")
+            Assert.Equal(2, Count("TSERVISTANEKIP", "EKIPFISID=@p0 AND EKIPFISACIK='Ekip E1' AND (EKIPKULKOD='AHMET' AND EKIPGOREV='Teknik Servis' OR EKIPKULKOD='AYSE' AND EKIPGOREV=@p1)", id, "Satış"))
+            f.BarButtonItem2.PerformClick()
+            Assert.Equal(("", 0), (f.txtAciklama.Text, f.GridView1.DataRowCount))
+            Assert.True(Focus(f.GridView2, "EKIPACIK", "Ekip E1") >= 0)
+            f.GridControl2.PerformDoubleClick()
+            Assert.Equal(("Ekip E1", 2, True), (f.txtAciklama.Text, f.GridView1.DataRowCount, f.btn_Sil.Enabled))
+            f.txtAciklama.Text = "Ekip E2"
+            f.GridView1.PerformCellButtonClick(Focus(f.GridView1, "EKIPKULKOD", "AYSE"), f.GridColumn2)
+            Messages.Said.Clear()
+            f.btn_Kaydet.PerformClick()
+            Assert.Equal({"Kayıt Edilsin mi ?", "Kayıt Edildi ..."}, Messages.Said)
+            Assert.Equal(1, Count("TSERVISEKIP", "EKIPID=@p0 AND EKIPACIK='Ekip E2'", id))
+            Assert.Equal(1, Count("TSERVISTANEKIP", "EKIPFISID=@p0", id))
+            Assert.Equal(1, Count("TSERVISTANEKIP", "EKIPFISID=@p0 AND EKIPFISACIK='Ekip E2' AND EKIPKULKOD='AHMET'", id))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EkipDeletesATeamAfterAsking()
+        Using f = Open(Of FrmEkipTan)("Ekip Tanımları")
+            f.txtAciklama.Text = "Ekip E3"
+            AddMember(f, "MEHMET")
+            f.btn_Kaydet.PerformClick()
+            Dim id = TestServer.Sql("SELECT EKIPID FROM TSERVISEKIP WHERE EKIPACIK='Ekip E3'")
+            Answer(False)
+            f.btn_Sil.PerformClick()
+            Assert.Equal(1, Count("TSERVISEKIP", "EKIPID=@p0", id))
+            Answer(True)
+            f.btn_Sil.PerformClick()
+            Assert.Equal({"Kayıt Silinsin mi ?", "Kayıt Silindi ..."}, Messages.Said)
+            Assert.Equal((0, 0), (Count("TSERVISEKIP", "EKIPID=@p0", id), Count("TSERVISTANEKIP", "EKIPFISID=@p0", id)))
+            Assert.Equal(-1, Focus(f.GridView2, "EKIPACIK", "Ekip E3"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EkipExportsItsMembersAndTeams()
+        Using f = Open(Of FrmEkipTan)("Ekip Tanımları")
+            f.txtAciklama.Text = "Ekip E4"
+            AddMember(f, "AHMET")
+            Assert.Contains("Ahmet Yılmaz", Export(Sub() f.GroupControl1.PerformButtonClick(0)))
+            f.btn_Kaydet_Yeni.PerformClick()
+            Assert.Equal("", f.txtAciklama.Text)
+            Assert.Contains("Ekip E4", Export(Sub() f.GroupControl3.PerformButtonClick(0)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EkipAsksBeforeClearingOrClosingWithUnsavedChanges()
+        Dim f = Open(Of FrmEkipTan)("Ekip Tanımları")
+        f.txtAciklama.Text = "Ekip E5"
+        Answer(False)
+        f.BarButtonItem2.PerformClick()
+        f.BarButtonItem1.PerformClick()
+        Assert.Equal(("Ekip E5", True), (f.txtAciklama.Text, f.Visible))
+        Answer(True)
+        f.BarButtonItem2.PerformClick()
+        Assert.Equal("", f.txtAciklama.Text)
+        f.txtAciklama.Text = "Ekip E5"
+        f.BarButtonItem1.PerformClick()
+        Assert.Equal({"Kaydedilmemiş Değişiklikler Var, Yeni Kayıt Açılsın mı ?", "Kaydedilmemiş Değişiklikler Var, Çıkılsın mı ?"}, Messages.Said)
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub EkipRefusesNoMemberNoTaskATwiceMemberNoNameAndNoMembers()
+        Using f = Open(Of FrmEkipTan)("Ekip Tanımları")
+            f.btnOnay.PerformClick()
+            f.txtPersonel.EditValue = "AHMET"
+            f.txtgorev.EditValue = Nothing
+            f.btnOnay.PerformClick()
+            f.txtgorev.Text = "Usta"
+            f.btnOnay.PerformClick()
+            AddMember(f, "AHMET")
+            Assert.Equal({"Lütfen Personel Seçiniz ...", "Lütfen Personel Görevi Giriniz ...", "Personel Daha Önce Seçilmiş ..."}, Messages.Said)
+            Assert.Equal(1, f.GridView1.DataRowCount)
+            Dim teams = Count("TSERVISEKIP", "1=1")
+            Messages.Said.Clear()
+            f.btn_Kaydet.PerformClick()
+            f.txtAciklama.Text = "Ekip E6"
+            f.GridView1.PerformCellButtonClick(0, f.GridColumn2)
+            f.btn_Kaydet.PerformClick()
+            Assert.Equal({"Lütfen Ekip Açıklaması Giriniz ...", "Seçili Personeli Kaldırmak İstediğinizden Emin Misiniz ...", "Lütfen Personel Seçiniz ..."}, Messages.Said)
+            Assert.Equal(teams, Count("TSERVISEKIP", "1=1"))
+        End Using
+    End Sub
+
+    ' ---------------------------------------------------------------- FrmSeriNoTan (serial numbers)
+
+    <Fact>
+    Public Sub SeriNoSavesWithPickersLoadsAndUpdates()
+        TestServer.Sql("INSERT INTO CARKART (CARKOD, CARUNVAN, CARCALFLAG, CARYAZADRNO) VALUES ('DEF-C1', 'Tanım Müşterisi', 1, 1)")
+        Using f = Open(Of FrmSeriNoTan)("Seri Numaraları")
+            Assert.True(Focus(f.GridViewSeriNo, "SERINO", "KMP2024001") >= 0)
+            f.txtSeriNo.Text = "SN-S1"
+            Pick(Of FrmListStk)("STKKOD", "POMPA-20", Sub() f.txtStkKod.PerformClick(0))
+            Pick(Of FrmListCarKart)("CARKOD", "DEF-C1", Sub() f.txtCarKod.PerformClick(0))
+            Assert.Equal(("Hidrofor Pompası 20 m", "Tanım Müşterisi"), (f.txtStkCins.Text, f.txtCarUnvan.Text))
+            f.txtAciklama1.Text = "Garantili"
+            f.btnKaydet.PerformClick()
+            Assert.Equal({"Kayıt Edilsin mi ?", "Kayıt Edildi ..."}, Messages.Said)
+            Assert.Equal(1, Count("TSERVISTANSERINO", "SERINO='SN-S1' AND STKKOD='POMPA-20' AND STKCINS=@p0 AND CARKOD='DEF-C1' AND ACIKLAMA1='Garantili'", "Hidrofor Pompası 20 m"))
+            Assert.Equal(("0", ""), (f.txtId.Text, f.txtSeriNo.Text))
+            f.btnYenile.PerformClick()
+            Focus(f.GridViewSeriNo, "SERINO", "SN-S1")
+            f.GridControl1.PerformDoubleClick()
+            Assert.Equal(("POMPA-20", "Garantili"), (f.txtStkKod.Text, f.txtAciklama1.Text))
+            f.txtAciklama1.Text = "Garanti dışı"
+            f.btnKaydet.PerformClick()
+            Assert.Equal(1, Count("TSERVISTANSERINO", "SERINO='SN-S1' AND ACIKLAMA1=@p0", "Garanti dışı"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SeriNoDeletesAfterAskingAndAsksBeforeLoadingOrClosingOverChanges()
+        TestServer.Sql("INSERT INTO TSERVISTANSERINO (SERINO, STKKOD, CARKOD) VALUES ('SN-S3', 'FLT-01', 'DEF-C2')")
+        Dim f = Open(Of FrmSeriNoTan)("Seri Numaraları")
+        Focus(f.GridViewSeriNo, "SERINO", "SN-S3")
+        f.GridControl1.PerformDoubleClick()
+        Answer(False)
+        f.btnSil.PerformClick()
+        Assert.Equal(1, Count("TSERVISTANSERINO", "SERINO='SN-S3'"))
+        Answer(True)
+        f.btnSil.PerformClick()
+        Assert.Equal({"Kayıt Silinsin mi ?", "Kayıt Silindi ..."}, Messages.Said)
+        Assert.Equal((0, -1), (Count("TSERVISTANSERINO", "SERINO='SN-S3'"), Focus(f.GridViewSeriNo, "SERINO", "SN-S3")))
+        f.txtSeriNo.Text = "SN-S4"
+        Answer(False)
+        Focus(f.GridViewSeriNo, "SERINO", "KMP2024002")
+        f.GridControl1.PerformDoubleClick()
+        f.btnKapat.PerformClick()
+        Assert.Equal(("SN-S4", True, 2), (f.txtSeriNo.Text, f.Visible, Messages.Said.Count))
+        Answer(True)
+        f.btnKapat.PerformClick()
+        Assert.Equal({"Kaydedilmemiş Değişiklikler Var, Çıkılsın mı ?"}, Messages.Said)
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub SeriNoRefusesNoSerialNoStockNoCustomerAndADefinedSerial()
+        Using f = Open(Of FrmSeriNoTan)("Seri Numaraları")
+            Dim before = Count("TSERVISTANSERINO", "1=1")
+            f.btnKaydet.PerformClick()
+            f.txtSeriNo.Text = "KMP2024001"
+            f.btnKaydet.PerformClick()
+            f.txtStkKod.Text = "KMP-100"
+            f.btnKaydet.PerformClick()
+            f.txtCarKod.Text = "120.003"
+            f.btnKaydet.PerformClick()
+            Assert.Equal({"Lütfen Seri No Giriniz ...", "Lütfen Stok Kodu Giriniz ...", "Lütfen Cari Kodu Giriniz ...", "Seri Numarası Daha Önce Tanımlanmış!"}, Messages.Said)
+            Assert.Equal(before, Count("TSERVISTANSERINO", "1=1"))
+        End Using
+    End Sub
+
+    ' ---------------------------------------------------------------- FrmArizaTan (fault definitions)
+
+    ''' <summary>The texts of a tree's nodes, each followed by its children's in brackets.</summary>
+    Private Shared Function Tree(nodes As DevExpress.XtraTreeList.Nodes.TreeListNodes) As String
+        Return String.Join(",", nodes.Select(Function(n) n("SERARIZACOZACIK").ToString() & If(n.Nodes.Count = 0, "", "[" & Tree(n.Nodes) & "]")))
+    End Function
+
+    <Fact>
+    Public Sub ArizaSavesItsSolutionTreePartsAndSpecialCodesShowsThemAgainAndUpdates()
+        Using f = Open(Of FrmArizaTan)("Arıza Tanımları")
+            Assert.Equal(("Ürün Grubu", "Öncelik", "n2"), (f.lblOzKod1.Text, f.lblOzKod3.Text, f.colSERARIZASTKMIKTAR.DisplayFormat.FormatString))
+            f.txtarizakod.Text = "AR-A1" : f.txtaciklama.Text = "Basınç düşük" : f.txtaciklama2.Text = "Hat"
+            Pick(Of FrmListOzkod)("OZKOD", "KOMPRESOR", Sub() f.txtOzKod1.PerformClick(0))
+            Pick(Of FrmListOzkod)("OZKOD", "ACIL", Sub() f.txtOzKod3.PerformClick(0))
+            f.BarButtonItem3.PerformClick()
+            f.TreeList1.SetNodeText(f.TreeList1.Nodes(0), "Kaçak var")
+            f.TreeList1.FocusedNode = f.TreeList1.Nodes(0)
+            f.BarButtonItem4.PerformClick()
+            f.TreeList1.SetNodeText(f.TreeList1.Nodes(0).Nodes(0), "Contayı değiştir")
+            f.BarButtonItem3.PerformClick()
+            f.TreeList1.SetNodeText(f.TreeList1.Nodes(1), "Motor ısınıyor")
+            Dim parts = f.GridViewArizaStoklar
+            Pick(Of FrmListStk)("STKKOD", "KMP-100", Sub() parts.PerformCellButtonClick(0, f.GridColumn10))
+            Pick(Of FrmListStkBirim)("STKBIRIMKOD", "TAKIM", Sub() parts.PerformCellButtonClick(0, f.GridColumn12))
+            parts.SetRowCellValue(0, "SERARIZASTKMIKTAR", 2.5D)
+            parts.FocusedRowHandle = 1
+            parts.SetFocusedRowCellValue("SERARIZASTKKOD", "Filtre")
+            parts.SetRowCellValue(1, "SERARIZASTKMIKTAR", 1D)
+            f.btnKaydet.PerformClick()
+            Assert.Equal({"Kayıt Edilsin mi ?", "Kayıt Edildi ..."}, Messages.Said)
+            Dim id = TestServer.Sql("SELECT SERARIZAID FROM TSERVISTANARIZA WHERE SERARIZAKOD='AR-A1' AND SERARIZAACIK2='Hat' AND SERARIZAOZKOD1='KOMPRESOR' AND SERARIZAOZKOD3='ACIL'")
+            Assert.Equal(2, Count("TSERVISTANARIZASTK", "SERARIZAID=@p0 AND (SERARIZASTKKOD='KMP-100' AND SERARIZASTKBRM='TAKIM' AND SERARIZASTKMIKTAR=2.5 OR SERARIZASTKKOD='FLT-01' AND SERARIZASTKCINS='Hava Filtresi' AND SERARIZASTKBRM='ADET' AND SERARIZASTKMIKTAR=1)", id))
+            Assert.Equal(1, Count("TSERVISTANARIZACOZ c", "SERARIZACOZFISID=@p0 AND SERARIZACOZACIK=@p1 AND SERARIZACOZPARENTID=(SELECT SERARIZACOZKEYID FROM TSERVISTANARIZACOZ WHERE SERARIZACOZFISID=@p0 AND SERARIZACOZACIK='Kaçak var')", id, "Contayı değiştir"))
+            f.btnYeni.PerformClick()
+            Assert.Equal(("", ""), (f.txtarizakod.Text, Tree(f.TreeList1.Nodes)))
+            Focus(f.GridViewListTanAriza, "SERARIZAKOD", "AR-A1")
+            f.GridControl1.PerformKeyDown(Keys.Enter)
+            Assert.Equal(("Basınç düşük", "ACIL", False), (f.txtaciklama.Text, f.txtOzKod3.Text, f.txtarizakod.Enabled))
+            Assert.Equal("Kaçak var[Contayı değiştir],Motor ısınıyor", Tree(f.TreeList1.Nodes))
+            Assert.Equal({"FLT-01", "KMP-100", ""}, {0, 1, 2}.Select(Function(h) parts.GetRowCellValue(h, "SERARIZASTKKOD").ToString()))
+            f.txtaciklama.Text = "Basınç çok düşük"
+            f.TreeList1.FocusedNode = f.TreeList1.Nodes(1)
+            f.BarButtonItem4.PerformClick()
+            f.TreeList1.SetNodeText(f.TreeList1.Nodes(1).Nodes(0), "Fanı temizle")
+            f.btnKaydet.PerformClick()
+            Assert.Equal(1, Count("TSERVISTANARIZA", "SERARIZAID=@p0 AND SERARIZAACIK=@p1", id, "Basınç çok düşük"))
+            Assert.Equal((4, 2), (Count("TSERVISTANARIZACOZ", "SERARIZACOZFISID=@p0", id), Count("TSERVISTANARIZASTK", "SERARIZAID=@p0", id)))
+            Focus(f.GridViewListTanAriza, "SERARIZAKOD", "AR-A1")
+            f.GridControl1.PerformDoubleClick()
+            Assert.Equal("Kaçak var[Contayı değiştir],Motor ısınıyor[Fanı temizle]", Tree(f.TreeList1.Nodes))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ArizaDeletesAfterAsking()
+        Using f = Open(Of FrmArizaTan)("Arıza Tanımları")
+            f.txtarizakod.Text = "AR-A2" : f.txtaciklama.Text = "Ses var"
+            f.BarButtonItem3.PerformClick()
+            f.TreeList1.SetNodeText(f.TreeList1.Nodes(0), "Rulman")
+            f.btnKaydet.PerformClick()
+            Dim id = TestServer.Sql("SELECT SERARIZAID FROM TSERVISTANARIZA WHERE SERARIZAKOD='AR-A2'")
+            Answer(False)
+            f.btnSil.PerformClick()
+            Assert.Equal(1, Count("TSERVISTANARIZA", "SERARIZAID=@p0", id))
+            Answer(True)
+            f.btnSil.PerformClick()
+            Assert.Equal({"Kayıt Silinsin mi ?", "Kayıt Silindi ..."}, Messages.Said)
+            Assert.Equal((0, 0), (Count("TSERVISTANARIZA", "SERARIZAID=@p0", id), Count("TSERVISTANARIZACOZ", "SERARIZACOZFISID=@p0", id)))
+            Assert.Equal((-1, ""), (Focus(f.GridViewListTanAriza, "SERARIZAKOD", "AR-A2"), f.txtarizakod.Text))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ArizaAsksBeforeClearingOrClosingWithUnsavedChanges()
+        Dim f = Open(Of FrmArizaTan)("Arıza Tanımları")
+        f.txtaciklama.Text = "Titreşim"
+        Answer(False)
+        f.btnYeni.PerformClick()
+        f.btnKapat.PerformClick()
+        Assert.Equal(("Titreşim", True, 2), (f.txtaciklama.Text, f.Visible, Messages.Said.Count))
+        Answer(True)
+        f.btnYeni.PerformClick()
+        Assert.Equal("", f.txtaciklama.Text)
+        f.txtaciklama.Text = "Titreşim"
+        f.btnKapat.PerformClick()
+        Assert.Equal({"Kaydedilmemiş Değişiklikler Var, Yeni Kayıt Açılsın mı ?", "Kaydedilmemiş Değişiklikler Var, Çıkılsın mı ?"}, Messages.Said)
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub ArizaExportsItsList()
+        TestServer.Sql("INSERT INTO TSERVISTANARIZA (SERARIZAKOD, SERARIZAACIK) VALUES ('AR-A3', 'Yağ kaçağı')")
+        Using f = Open(Of FrmArizaTan)("Arıza Tanımları")
+            Assert.Contains("AR-A3", Export(Sub() f.GroupControl2.PerformButtonClick(0)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ArizaRefusesNoCodeNoDescriptionADefinedCodeAndDeletingAUsedCode()
+        TestServer.Sql("INSERT INTO TSERVISTANARIZA (SERARIZAKOD, SERARIZAACIK) VALUES ('AR-A4', 'Elektrik')")
+        TestServer.Sql("INSERT INTO TSERVISARIZA (SERFISID, ARIZAKOD) VALUES (0, 'AR-A4')")
+        Using f = Open(Of FrmArizaTan)("Arıza Tanımları")
+            Dim before = Count("TSERVISTANARIZA", "1=1")
+            f.txtaciklama.Text = "Kısa devre"
+            f.btnKaydet.PerformClick()
+            f.txtaciklama.Text = ""
+            f.txtarizakod.Text = "AR-A4"
+            f.btnKaydet.PerformClick()
+            f.txtaciklama.Text = "Kısa devre"
+            f.btnKaydet.PerformClick()
+            Assert.Equal(before, Count("TSERVISTANARIZA", "1=1"))
+            Focus(f.GridViewListTanAriza, "SERARIZAKOD", "AR-A4")
+            f.GridControl1.PerformDoubleClick()
+            f.btnSil.PerformClick()
+            Assert.Equal({"Lütfen Arıza Kodu Giriniz ...", "Lütfen Açıklama Giriniz ...", "Arıza Kodu Daha Önce Tanımlanmış ...", "Kullanılmış Arıza Kodu Silinemez ..."}, Messages.Said)
+            Assert.Equal(1, Count("TSERVISTANARIZA", "SERARIZAKOD='AR-A4'"))
+        End Using
+    End Sub
+End Class
