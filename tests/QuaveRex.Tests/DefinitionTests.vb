@@ -35,16 +35,6 @@ Public Class DefinitionTests
         Messages.Said.Clear()
     End Sub
 
-    ''' <summary>Clicks an export button and saves the list through the export dialog; gives the file's text.</summary>
-    Private Shared Function Export(click As Action) As String
-        click()
-        Dim dialog = Application.OpenForms.OfType(Of FrmExport)().Last()
-        Dim file = Path.GetTempFileName()
-        dialog.txtDosya.Text = file
-        dialog.btnTamam.PerformClick()
-        Return IO.File.ReadAllText(file)
-    End Function
-
     Private Shared Function Count(table As String, where As String, ParamArray values() As Object) As Integer
         Return CInt(TestServer.Sql("SELECT COUNT(*) FROM " & table & " WHERE " & where, values))
     End Function
@@ -106,7 +96,7 @@ Public Class DefinitionTests
     Public Sub AracExportsItsList()
         TestServer.Sql("INSERT INTO TSERVISTANARAC (SERARACPLAKA) VALUES ('06 DEF 905')")
         Using f = Open(Of FrmAracTan)("Araç Tanımları")
-            Assert.Contains("06 DEF 905", Export(Sub() f.GroupControl2.PerformButtonClick(0)))
+            Assert.Contains("06 DEF 905", Exported(Sub() f.GroupControl2.PerformButtonClick(0)))
         End Using
     End Sub
 
@@ -191,7 +181,7 @@ Public Class DefinitionTests
     Public Sub GonderiExportsItsList()
         TestServer.Sql("INSERT INTO TSERVISGONTIP (GONTIPACIKLAMA) VALUES ('Kargo G6')")
         Using f = Open(Of FrmGonderiTan)("Gönderi Tipleri")
-            Assert.Contains("Kargo G6", Export(Sub() f.GroupControl2.PerformButtonClick(0)))
+            Assert.Contains("Kargo G6", Exported(Sub() f.GroupControl2.PerformButtonClick(0)))
         End Using
     End Sub
 
@@ -270,7 +260,7 @@ Public Class DefinitionTests
     Public Sub KategoriExportsItsList()
         TestServer.Sql("INSERT INTO TSERVISTANTIP (SERTIPACIKLAMA, SERTIPTIPI) VALUES ('Montaj K6', 1)")
         Using f = Open(Of FrmKategoriTan)("Servis Kategorileri")
-            Assert.Contains("Montaj K6", Export(Sub() f.GroupControl2.PerformButtonClick(0)))
+            Assert.Contains("Montaj K6", Exported(Sub() f.GroupControl2.PerformButtonClick(0)))
         End Using
     End Sub
 
@@ -358,10 +348,10 @@ Public Class DefinitionTests
         Using f = Open(Of FrmEkipTan)("Ekip Tanımları")
             f.txtAciklama.Text = "Ekip E4"
             AddMember(f, "AHMET")
-            Assert.Contains("Ahmet Yılmaz", Export(Sub() f.GroupControl1.PerformButtonClick(0)))
+            Assert.Contains("Ahmet Yılmaz", Exported(Sub() f.GroupControl1.PerformButtonClick(0)))
             f.btn_Kaydet_Yeni.PerformClick()
             Assert.Equal("", f.txtAciklama.Text)
-            Assert.Contains("Ekip E4", Export(Sub() f.GroupControl3.PerformButtonClick(0)))
+            Assert.Contains("Ekip E4", Exported(Sub() f.GroupControl3.PerformButtonClick(0)))
         End Using
     End Sub
 
@@ -565,7 +555,7 @@ Public Class DefinitionTests
     Public Sub ArizaExportsItsList()
         TestServer.Sql("INSERT INTO TSERVISTANARIZA (SERARIZAKOD, SERARIZAACIK) VALUES ('AR-A3', 'Yağ kaçağı')")
         Using f = Open(Of FrmArizaTan)("Arıza Tanımları")
-            Assert.Contains("AR-A3", Export(Sub() f.GroupControl2.PerformButtonClick(0)))
+            Assert.Contains("AR-A3", Exported(Sub() f.GroupControl2.PerformButtonClick(0)))
         End Using
     End Sub
 
