@@ -208,6 +208,10 @@ Partial Public Class FrmAktServis
         End Try
     End Sub
 
+    Private Sub txtaciklama_TextChanged(sender As Object, e As EventArgs) Handles txtekip.EditValueChanged, txtarac.EditValueChanged, txtGonderiTipi.EditValueChanged, txtcikiskm.EditValueChanged, txtbastar.EditValueChanged, txtbassaat.EditValueChanged, txtServisSaati.TextChanged, txtMakinaSaati.EditValueChanged, txtaciklama.TextChanged
+        Bekle = True
+    End Sub
+
     ''' <summary>
     ''' Loads the parts already recorded for the reference in txtRefNo.
     ''' </summary>
@@ -282,7 +286,6 @@ Partial Public Class FrmAktServis
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
             Me.txtdurum.EditValue = Nothing
-            Goster()
             Me.txtekip.EditValue = Nothing
             Me.txtarac.EditValue = Nothing
             Me.txtcikiskm.EditValue = 0D

@@ -28,7 +28,7 @@ Public Module Program
         add("Ekip Tanımları", Function() Cleared(New FrmEkipTan()))
         add("Araç Tanımları", Function() New FrmAracTan())
         add("Gönderi Tipleri", Function() New FrmGonderiTan())
-        add("Servis Kategorileri", Function() New FrmKategoriTan())
+        add("Servis Kategorileri", Function() Cleared(New FrmKategoriTan()))
         add("Seri Numaraları", Function() Cleared(New FrmSeriNoTan()))
         Return menu
     End Function

@@ -398,10 +398,11 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
+    ''' <summary>The action button (index 0) opens the list, whatever its kind.</summary>
     Public Class PopupBaseEdit
         Inherits ButtonEdit
         Protected Overrides Function IsDropDown(b As EditorButton) As Boolean
-            Return b.Kind = ButtonPredefines.Combo OrElse b.Kind = ButtonPredefines.DropDown
+            Return b.Index = 0
         End Function
     End Class
 
@@ -414,15 +415,6 @@ Namespace DevExpress.XtraEditors
             Get
                 Return CType(Props, RepositoryItemComboBox)
             End Get
-        End Property
-        ''' <summary>The value when it is one of the items; setting one that is not clears the editor.</summary>
-        Public Property SelectedItem As Object
-            Get
-                Return If(Properties.Items.Contains(EditValue), EditValue, Nothing)
-            End Get
-            Set(value As Object)
-                EditValue = If(Properties.Items.Contains(value), value, Nothing)
-            End Set
         End Property
         Public Property SelectedIndex As Integer
             Get
@@ -540,14 +532,6 @@ Namespace DevExpress.XtraEditors
             Get
                 Return CType(Props, RepositoryItemTimeEdit)
             End Get
-        End Property
-        Public Property Time As Date
-            Get
-                Return If(TypeOf EditValue Is Date, CDate(EditValue), Date.MinValue)
-            End Get
-            Set(value As Date)
-                EditValue = value
-            End Set
         End Property
         Private Shared Function ReadTime(s As String, ByRef d As Date) As Boolean
             Dim t As TimeSpan

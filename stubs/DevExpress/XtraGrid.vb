@@ -236,7 +236,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public ReadOnly Property Columns As GridColumnCollection
         Public Event CellValueChanged As CellValueChangedEventHandler
         Public Event FocusedRowObjectChanged As FocusedRowObjectChangedEventHandler
-        Public Event FocusedRowChanged As EventHandler
         Public Sub New()
             Columns = New GridColumnCollection(Me)
         End Sub
@@ -244,12 +243,14 @@ Namespace DevExpress.XtraGrid.Views.Base
         Friend ReadOnly Property Rows As DataView
             Get
                 Dim src = If(GridControl Is Nothing, Nothing, GridControl.DataSource)
-                If TypeOf src Is DataTable Then Return CType(src, DataTable).DefaultView
-                If TypeOf src Is DataView Then Return CType(src, DataView)
-                If TypeOf src Is IListSource Then Return TryCast(CType(src, IListSource).GetList(), DataView)
-                Return Nothing
+                If TypeOf src Is IListSource Then src = CType(src, IListSource).GetList()
+                Return Filtered(TryCast(src, DataView))
             End Get
         End Property
+        ''' <summary>The rows of the bound view that the view's filter keeps.</summary>
+        Protected Overridable Function Filtered(all As DataView) As DataView
+            Return all
+        End Function
         Public ReadOnly Property DataRowCount As Integer
             Get
                 Return If(Rows Is Nothing, 0, Rows.Count)
@@ -274,9 +275,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Function GetRow(rowHandle As Integer) As Object
             Return If(IsValidRowHandle(rowHandle), Rows(rowHandle), Nothing)
         End Function
-        Public Function GetFocusedDataRow() As DataRow
-            Return GetDataRow(FocusedRowHandle)
-        End Function
         Private Function FieldOf(column As Object) As String
             Return If(TypeOf column Is GridColumn, CType(column, GridColumn).FieldName, CStr(column))
         End Function
@@ -289,9 +287,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim f = FieldOf(column)
             If r Is Nothing OrElse Not r.Table.Columns.Contains(f) Then Return Nothing
             Return r(f)
-        End Function
-        Public Function GetRowCellDisplayText(rowHandle As Integer, column As Object) As String
-            Return ColumnOf(FieldOf(column)).DisplayText(GetRowCellValue(rowHandle, column))
         End Function
         ''' <summary>Writes the cell and raises CellValueChanged, as an edit by the user does.</summary>
         Public Sub SetRowCellValue(rowHandle As Integer, column As Object, value As Object)
@@ -326,16 +321,14 @@ Namespace DevExpress.XtraGrid.Views.Base
                 ShowFocus()
             End Set
         End Property
-        ''' <summary>Records the focused row and raises the focus events when it moved to another row.</summary>
+        ''' <summary>Records the focused row and raises FocusedRowObjectChanged when it is another row.</summary>
         Friend Sub SetFocus(rowHandle As Integer)
-            Dim moved = rowHandle <> focused
             focused = rowHandle
             Dim r = GetDataRow(rowHandle)
             If r IsNot lastRow Then
                 lastRow = r
                 RaiseEvent FocusedRowObjectChanged(Me, New FocusedRowObjectChangedEventArgs(rowHandle, GetRow(rowHandle)))
             End If
-            If moved Then RaiseEvent FocusedRowChanged(Me, EventArgs.Empty)
         End Sub
         Protected Overridable Sub ShowFocus()
         End Sub
@@ -381,13 +374,10 @@ Namespace DevExpress.XtraGrid.Views.Base
             CloseEditor()
             Return True
         End Function
-        Public Sub ClearColumnsFilter()
+        Public Overridable Sub ClearColumnsFilter()
             If Rows IsNot Nothing Then Rows.RowFilter = ""
         End Sub
         Public Sub ClearFindFilter()
-        End Sub
-        Public Sub RefreshData()
-            RefreshView()
         End Sub
     End Class
 End Namespace
@@ -399,11 +389,21 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Full
     End Enum
     Public Class GridOptionsView
+        Private _filterRow As Boolean
+        Friend Changed As Action
         Public Property BestFitMode As GridBestFitMode
         Public Property ColumnAutoWidth As Boolean = True
         Public Property ColumnHeaderAutoHeight As DefaultBoolean
         Public Property RowAutoHeight As Boolean
         Public Property ShowAutoFilterRow As Boolean
+            Get
+                Return _filterRow
+            End Get
+            Set(value As Boolean)
+                _filterRow = value
+                Changed?.Invoke()
+            End Set
+        End Property
         Public Property ShowFooter As Boolean
         Public Property ShowGroupPanel As Boolean = True
         Public Property ShowIndicator As Boolean = True
@@ -481,6 +481,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End If
             Return MyBase.ProcessDialogKey(keyData)
         End Function
+        Protected Overrides Sub OnParentChanged(e As EventArgs)
+            MyBase.OnParentChanged(e)
+            If Parent IsNot Nothing Then Parent.Controls.Add(View.FilterRow)
+        End Sub
     End Class
 
     ''' <summary>Rows and columns in a DataGridView, with the cell events of the grid view.</summary>
@@ -491,6 +495,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             .BackgroundColor = SystemColors.Window, .RowHeadersWidth = 30}
         Private syncing As Boolean
         Private Const ButtonWidth As Integer = 18
+        ''' <summary>The auto filter row: a box over each visible column, above the grid.</summary>
+        Friend ReadOnly FilterRow As New Panel With {.Dock = DockStyle.Top, .Height = 22, .Visible = False}
+        Private ReadOnly filters As New Dictionary(Of GridColumn, String)
+        Private filteredRows As DataView
         Public Property ColumnPanelRowHeight As Integer
         Public Property CustomizationFormBounds As Rectangle
         Public Property IndicatorWidth As Integer = -1
@@ -522,6 +530,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             AddHandler grid.DataError, Sub(s, e) e.ThrowException = False
             AddHandler grid.DoubleClick, Sub(s, e) If GridControl IsNot Nothing Then GridControl.RaiseDoubleClick(e)
             AddHandler grid.KeyDown, Sub(s, e) If GridControl IsNot Nothing Then GridControl.RaiseKeyDown(e)
+            AddHandler grid.ColumnWidthChanged, AddressOf PlaceFilterBoxes
+            AddHandler grid.Scroll, AddressOf PlaceFilterBoxes
+            AddHandler grid.SizeChanged, AddressOf PlaceFilterBoxes
+            OptionsView.Changed = AddressOf ShowFilterRow
         End Sub
         Friend Overrides ReadOnly Property ViewControl As Control
             Get
@@ -570,7 +582,55 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Finally
                 syncing = False
             End Try
+            ShowFilterRow()
             ShowFocus()
+        End Sub
+
+        ''' <summary>Shows the filter row when asked, with a box for each visible column.</summary>
+        Private Sub ShowFilterRow()
+            FilterRow.Visible = OptionsView.ShowAutoFilterRow
+            Dim cols = VisibleColumns
+            If Not FilterRow.Controls.Cast(Of Control).Select(Function(b) b.Tag).SequenceEqual(cols) Then
+                FilterRow.Controls.Clear()
+                For Each c In cols
+                    Dim column = c, text = ""
+                    filters.TryGetValue(c, text)
+                    Dim box As New TextBox With {.Tag = c, .Name = c.FieldName, .Text = text}
+                    AddHandler box.TextChanged, Sub() Filter(column, box.Text)
+                    FilterRow.Controls.Add(box)
+                Next
+            End If
+            PlaceFilterBoxes()
+        End Sub
+        Private Sub PlaceFilterBoxes()
+            If syncing OrElse Not OptionsView.ShowAutoFilterRow Then Return
+            For i = 0 To Math.Min(FilterRow.Controls.Count, grid.Columns.Count) - 1
+                Dim r = grid.GetColumnDisplayRectangle(i, False)
+                FilterRow.Controls(i).SetBounds(r.X, 0, r.Width, FilterRow.Height)
+            Next
+        End Sub
+        ''' <summary>Keeps the rows whose cell in the column shows the text; an empty text keeps all.</summary>
+        Private Sub Filter(column As GridColumn, text As String)
+            filters(column) = text
+            filteredRows = Nothing
+            DataChanged()
+        End Sub
+        Protected Overrides Function Filtered(all As DataView) As DataView
+            Dim active = filters.Where(Function(f) f.Value <> "").ToList()
+            If all Is Nothing OrElse active.Count = 0 Then Return all
+            If filteredRows Is Nothing OrElse filteredRows.Table IsNot all.Table Then
+                filteredRows = all.Table.AsEnumerable().Where(Function(r) active.All(Function(f) CellText(f.Key,
+                    If(r.Table.Columns.Contains(f.Key.FieldName), r(f.Key.FieldName), Nothing), r.Table.Rows.IndexOf(r)).IndexOf(f.Value, StringComparison.CurrentCultureIgnoreCase) >= 0)).AsDataView()
+            End If
+            Return filteredRows
+        End Function
+        Public Overrides Sub ClearColumnsFilter()
+            filters.Clear()
+            filteredRows = Nothing
+            For Each box As Control In FilterRow.Controls
+                box.Text = ""
+            Next
+            MyBase.ClearColumnsFilter()
         End Sub
         Protected Overrides Sub RefreshView()
             If grid.DataSource IsNot Rows Then ColumnsChanged() Else grid.Invalidate()
@@ -611,7 +671,17 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub Focus()
             grid.Focus()
         End Sub
+        ''' <summary>Opens a small window listing the columns, each with a check box that shows or hides it.</summary>
         Public Sub ShowCustomization()
+            Dim cols = Columns.Where(Function(c) c.OptionsColumn.ShowInCustomizationForm).ToList()
+            Dim list As New CheckedListBox With {.Dock = DockStyle.Fill, .CheckOnClick = True}
+            For Each c In cols
+                list.Items.Add(If(c.Caption = "", c.FieldName, c.Caption), c.Visible)
+            Next
+            AddHandler list.ItemCheck, Sub(s, e) cols(e.Index).Visible = (e.NewValue = CheckState.Checked)
+            Dim f As New Form With {.Text = "Customization", .Size = New Size(220, 320), .FormBorderStyle = FormBorderStyle.SizableToolWindow, .ShowInTaskbar = False}
+            f.Controls.Add(list)
+            f.Show(grid.FindForm())
         End Sub
 
         ''' <summary>Presses button number buttonIndex of the column's editor in the row's cell, as a user's click there does.</summary>
@@ -621,7 +691,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim be = TryCast(column.ColumnEdit, RepositoryItemButtonEdit)
             If be Is Nothing Then Return
             Dim b = be.Buttons(buttonIndex)
-            If (b.Kind = ButtonPredefines.Combo OrElse b.Kind = ButtonPredefines.DropDown) AndAlso TypeOf be Is RepositoryItemPopupBase Then
+            If b.Index = 0 AndAlso TypeOf be Is RepositoryItemPopupBase Then
                 PickPopup(rowHandle, column)
             Else
                 be.RaiseButtonClick(Me, New ButtonPressedEventArgs(b))
@@ -661,9 +731,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If c Is Nothing OrElse e.RowIndex < 0 Then Return
             Dim value = GetRowCellValue(e.RowIndex, c.FieldName)
             If TypeOf grid.Columns(e.ColumnIndex) Is DataGridViewTextBoxColumn Then
-                Dim a As New CustomColumnDisplayTextEventArgs(c, value, c.DisplayText(value), e.RowIndex)
-                RaiseEvent CustomColumnDisplayText(Me, a)
-                e.Value = a.DisplayText
+                e.Value = CellText(c, value, e.RowIndex)
                 e.FormattingApplied = True
             End If
             Dim rs As New RowStyleEventArgs(e.RowIndex)
@@ -676,6 +744,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 If a.Font IsNot Nothing Then e.CellStyle.Font = a.Font
             Next
         End Sub
+
+        ''' <summary>The text a cell shows: the column's text for the value, as CustomColumnDisplayText leaves it.</summary>
+        Private Function CellText(c As GridColumn, value As Object, listSourceRowIndex As Integer) As String
+            Dim a As New CustomColumnDisplayTextEventArgs(c, value, c.DisplayText(value), listSourceRowIndex)
+            RaiseEvent CustomColumnDisplayText(Me, a)
+            Return a.DisplayText
+        End Function
 
         Private Function ButtonsOf(columnIndex As Integer) As List(Of EditorButton)
             Dim c = ColumnAt(columnIndex)

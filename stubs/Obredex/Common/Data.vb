@@ -54,6 +54,7 @@ Namespace ObredexCommon.Obredex.Data.Eta
                 ValueMember = "ID"
                 DisplayMember = "NAME"
                 NullText = ""
+                Buttons.Add(New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo))
             End Sub
         End Class
     End Namespace
