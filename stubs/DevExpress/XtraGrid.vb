@@ -499,6 +499,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Friend ReadOnly FilterRow As New Panel With {.Dock = DockStyle.Top, .Height = 22, .Visible = False}
         Private ReadOnly filters As New Dictionary(Of GridColumn, String)
         Private filteredRows As DataView
+        Private Shared ReadOnly RowPredicate As Reflection.PropertyInfo = GetType(DataView).GetProperty("RowPredicate", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Public Property ColumnPanelRowHeight As Integer
         Public Property CustomizationFormBounds As Rectangle
         Public Property IndicatorWidth As Integer = -1
@@ -619,8 +620,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim active = filters.Where(Function(f) f.Value <> "").ToList()
             If all Is Nothing OrElse active.Count = 0 Then Return all
             If filteredRows Is Nothing OrElse filteredRows.Table IsNot all.Table Then
-                filteredRows = all.Table.AsEnumerable().Where(Function(r) active.All(Function(f) CellText(f.Key,
-                    If(r.Table.Columns.Contains(f.Key.FieldName), r(f.Key.FieldName), Nothing), r.Table.Rows.IndexOf(r)).IndexOf(f.Value, StringComparison.CurrentCultureIgnoreCase) >= 0)).AsDataView()
+                filteredRows = New DataView(all.Table, all.RowFilter, all.Sort, all.RowStateFilter)
+                ' A DataView filters by a predicate through its RowPredicate, which LINQ's AsDataView sets (Mono has no AsDataView).
+                RowPredicate.SetValue(filteredRows, New Predicate(Of DataRow)(Function(r) active.All(Function(f) CellText(f.Key,
+                    If(r.Table.Columns.Contains(f.Key.FieldName), r(f.Key.FieldName), Nothing), r.Table.Rows.IndexOf(r)).IndexOf(f.Value, StringComparison.CurrentCultureIgnoreCase) >= 0)))
             End If
             Return filteredRows
         End Function

@@ -7,10 +7,21 @@ Public Class DocumentsAndMapTests
         TestServer.Start()
     End Sub
 
+    ''' <summary>A request of its own, and its documents folder as the documents window builds it, emptied.</summary>
+    Private Shared Function Request(ByRef folder As String) As Integer
+        Request = ListData.Request(Code("DOK"), Today)
+        folder = (Application.StartupPath & "\Document\Services\SERVISDB\" & Request).Replace("\", "/")
+        If Directory.Exists(folder) Then Directory.Delete(folder, True)
+    End Function
+
+    Private Shared Function Listed(list As ListView) As IEnumerable(Of String)
+        Return list.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text)
+    End Function
+
     <Fact>
-    Public Sub DocumentsListTheRequestFolderMadeOnSaveAndTakeAddedFiles()
-        Dim id = New Random().Next(100000, 999999).ToString()
-        Dim folder = (Application.StartupPath & "\Document\Services\SERVISDB\" & id).Replace("\", "/")
+    Public Sub DocumentsWindowMakesTheRequestFolderOnSaveAndListsItsFiles()
+        Dim folder As String = Nothing
+        Dim id = Request(folder)
         Using form As New QuaveRex.FrmDokuman(" " & id & " ")
             form.Show()
             Assert.Empty(form.UserDocument1.lstDosyalar.Items)
@@ -23,15 +34,39 @@ Public Class DocumentsAndMapTests
             form.BarButtonItem1.PerformClick()
             Assert.True(Directory.Exists(folder))
             Assert.Equal(form.Msg.Saved, Messages.Said.Last())
-
-            Dim file = Path.Combine(Path.GetTempPath(), "rapor-" & id & ".txt")
-            IO.File.WriteAllText(file, "servis raporu")
-            form.UserDocument1.Ekle(file)
-            Assert.True(IO.File.Exists(Path.Combine(folder, Path.GetFileName(file))))
         End Using
+        File.WriteAllText(Path.Combine(folder, "rapor.txt"), "servis raporu")
         Using again As New QuaveRex.FrmDokuman(id)
             again.Show()
-            Assert.Equal({"rapor-" & id & ".txt"}, again.UserDocument1.lstDosyalar.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+            Assert.Equal({"rapor.txt"}, Listed(again.UserDocument1.lstDosyalar))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RequestFormAndVisitDocumentsShowTheSameFiles()
+        Dim folderA As String = Nothing, folderB As String = Nothing
+        Dim a = Request(folderA), b = Request(folderB)
+        ' A file of request a, put where its request form's Doküman tab keeps it, is listed by a visit's Doküman Yükle.
+        Dim tab = ObredexCommon.Islemler.Path.ServisDocumentPath & a
+        Directory.CreateDirectory(tab)
+        File.WriteAllText(Path.Combine(tab, "a.txt"), "a")
+        Using visit As New FrmAktServis(a)
+            visit.Yeni()
+            visit.Show()
+            visit.BarButtonItem8.PerformClick()
+            Using d = ListData.Opened(Of FrmDokuman)()
+                Assert.Equal({"a.txt"}, Listed(d.UserDocument1.lstDosyalar))
+            End Using
+        End Using
+        ' A file that the documents window keeps for request b is listed by b's request form, not by a's.
+        Directory.CreateDirectory(folderB)
+        File.WriteAllText(Path.Combine(folderB, "b.txt"), "b")
+        Using s As New FrmService
+            s.Show()
+            s.Eski(b)
+            Assert.Equal({"b.txt"}, Listed(s.UserDocument1.lstDosyalar))
+            s.Eski(a)
+            Assert.Equal({"a.txt"}, Listed(s.UserDocument1.lstDosyalar))
         End Using
     End Sub
 

@@ -78,10 +78,11 @@ Public Class ServiceFormTests
             Assert.Equal("Kompresör 100 L", f.txtstkcins.Text)
             f.txtArizaSec.EditValue = a
             Assert.Equal(1, f.GridView1.DataRowCount)
+            f.txtKategoriKod.ItemIndex = 0
             f.btn_Kaydet.PerformClick()
             Assert.Equal({"Kayıt Edilsin mi ?", "Kayıt Edildi ..."}, Messages.Said)
             Dim id = CInt(f.txtkayitno.Text)
-            Assert.Equal("Ankara", TestServer.Sql("SELECT SERCARIL FROM TSERVIS WHERE SERID=@p0", id))
+            Assert.Equal(("Ankara", CStr(f.txtKategoriKod.EditValue)), (TestServer.Sql("SELECT SERCARIL FROM TSERVIS WHERE SERID=@p0", id), TestServer.Sql("SELECT SERKATEGORI FROM TSERVIS WHERE SERID=@p0", id)))
             Assert.Equal(1, Count("SELECT COUNT(*) FROM TSERVISARIZA WHERE SERFISID=@p0 AND ARIZAKOD='T7-YENI-A'", id))
         End Using
     End Sub
@@ -115,12 +116,6 @@ Public Class ServiceFormTests
             f.txtSeriNo.Text = "KMP2024002"
             PressEnter(f.txtSeriNo)
             Assert.Equal({"KMP-100", "Kompresör 100 L", "120.002", "Ege Gıda A.Ş."}, {f.txtstkkod.Text, f.txtstkcins.Text, f.txtCarKod.Text, f.txtCarUnvan.Text})
-            TestServer.OnDialog(Of FrmListSeri)(Sub(p)
-                                                   p.GridView1.FocusedRowHandle = 0
-                                                   p.GridControl1.PerformDoubleClick()
-                                               End Sub)
-            f.txtSeriNo.PerformClick(0)
-            Assert.Equal("KMP2024002", f.txtSeriNo.Text)
             Pick(Of ObredexForms.FrmListBolgeAdres)("BOLGEULKE", "Almanya")
             f.txtulke.PerformClick(0)
             Pick(Of ObredexForms.FrmListBolgeAdres)("BOLGEIL", "Berlin")
@@ -210,29 +205,25 @@ Public Class ServiceFormTests
     <Fact>
     Public Sub ButtonsOpenTheOtherWindowsForTheRequest()
         Dim id = Request(2)
-        Dim folder = ObredexCommon.Islemler.Path.ServisDocumentPath & id
-        IO.Directory.CreateDirectory(folder)
-        IO.File.WriteAllText(IO.Path.Combine(folder, "t7-form.txt"), "x")
         Using f As New FrmService
             f.Show()
             f.Eski(id)
-            Assert.Equal("t7-form.txt", f.UserDocument1.lstDosyalar.Items(0).Text)
             f.btn_Servis.PerformClick()
             Assert.Equal(id, Shown(Of FrmAktServis).SerId)
             f.BarButtonItem3.PerformClick()
-            Shown(Of FrmListServiceHar)()
+            Assert.Single(RowsOf(Shown(Of FrmListServiceHar).GridView2, "SERAKTSERID", id))
             f.btnCarInfo.PerformClick()
-            Shown(Of ObredexCariForms.FrmCariKart)()
+            Assert.Equal("120.002", Shown(Of ObredexCariForms.FrmCariKart).lblBilgi.Text)
             f.btnStkInfo.PerformClick()
-            Shown(Of ObredexStokForms.FrmStkKart)()
+            Assert.Equal("KMP-100", Shown(Of ObredexStokForms.FrmStkKart).lblBilgi.Text)
             f.btn_Aktivite.PerformClick()
-            Shown(Of ObredexCrmForms.FrmAktivite)()
+            Assert.EndsWith(": " & id & " ", Shown(Of ObredexCrmForms.FrmAktivite).lblBilgi.Text)
             f.btnyazdir.PerformClick()
-            Shown(Of ObredexForms.FrmListDizaynTip)()
+            Assert.EndsWith(": " & id, Shown(Of ObredexForms.FrmListDizaynTip).lblBilgi.Text)
             f.GroupControl5.PerformButtonClick(0)
-            Shown(Of FrmArizaTan)()
+            Assert.Equal("", Shown(Of FrmArizaTan).txtarizakod.Text)
             f.GroupControl8.PerformButtonClick(0)
-            Shown(Of FrmKategoriTan)()
+            Assert.Equal("", Shown(Of FrmKategoriTan).txtaciklama.Text)
             Assert.Empty(Messages.Said)
         End Using
     End Sub

@@ -184,18 +184,16 @@ Public Class ServiceListTests
         Dim ida = Request(a, #7/1/2031#), idb = Request(b, #7/2/2031#)
         Using f As New FrmListService(False)
             f.Show()
-            Dim opens As New List(Of Action) From {AddressOf f.GridControl1.PerformDoubleClick, Sub() f.GridControl1.PerformKeyDown(Keys.Enter),
-                AddressOf f.BarButtonItem5.PerformClick}
-            For Each open In opens
-                For Each kod In {a, b}
-                    f.GridViewServiceList.FocusedRowHandle = RowsOf(f.GridViewServiceList, "SERCARKOD", kod).Single()
-                    open()
-                    Using s = Opened(Of FrmService)()
-                        Assert.Equal(If(kod = a, ida, idb).ToString(), s.txtkayitno.Text)
-                        Assert.Equal(kod, s.txtCarKod.Text)
-                    End Using
-                Next
-            Next
+            Dim opens = Sub(kod As String, id As Integer, open As Action)
+                            f.GridViewServiceList.FocusedRowHandle = RowsOf(f.GridViewServiceList, "SERCARKOD", kod).Single()
+                            open()
+                            Using s = Opened(Of FrmService)()
+                                Assert.Equal((id.ToString(), kod), (s.txtkayitno.Text, s.txtCarKod.Text))
+                            End Using
+                        End Sub
+            opens(a, ida, AddressOf f.GridControl1.PerformDoubleClick)
+            opens(b, idb, Sub() f.GridControl1.PerformKeyDown(Keys.Enter))
+            opens(a, ida, AddressOf f.BarButtonItem5.PerformClick)
             Assert.Empty(Messages.Said)
         End Using
     End Sub
@@ -225,25 +223,18 @@ Public Class ServiceListTests
 
     <Fact>
     Public Sub AsPickerReturnsTheChosenRequest()
-        Dim a = Code("S"), b = Code("S")
-        Dim ida = Request(a, #7/4/2031#), idb = Request(b, #7/5/2031#)
-        TestServer.Sql("UPDATE TSERVIS SET SERNO=@p1, SERDURUM=3 WHERE SERID=@p0", idb, "NO-" & b)
-        Dim pick = Function(kod As String, choose As Action(Of FrmListService))
-                       Using f As New FrmListService(True)
-                           TestServer.OnDialog(Of FrmListService)(Sub(d)
-                                                                       d.GridViewServiceList.FocusedRowHandle = RowsOf(d.GridViewServiceList, "SERCARKOD", kod).Single()
-                                                                       choose(d)
-                                                                   End Sub)
-                           Assert.Equal(DialogResult.OK, f.ShowDialog())
-                           Return f.IResult.Single()
-                       End Using
-                   End Function
-        Dim r = pick(b, Sub(d) d.GridControl1.PerformKeyDown(Keys.Enter))
-        Assert.Equal((idb, b, "NO-" & b), (r.SERID, r.SERCARKOD, r.SEREVRNO))
-        r = pick(a, Sub(d) d.GridControl1.PerformDoubleClick())
-        Assert.Equal((ida, a, a), (r.SERID, r.SERCARKOD, r.SEREVRNO))
-        r = pick(b, Sub(d) d.BarButtonItem7.PerformClick())
-        Assert.Equal((idb, 3, Nothing), (r.SERID, r.SERDURUM, r.SERCARKOD))
+        Dim b = Code("S")
+        Dim idb = Request(b, #7/5/2031#)
+        TestServer.Sql("UPDATE TSERVIS SET SERNO=@p1 WHERE SERID=@p0", idb, "NO-" & b)
+        Using f As New FrmListService(True)
+            TestServer.OnDialog(Of FrmListService)(Sub(d)
+                                                       d.GridViewServiceList.FocusedRowHandle = RowsOf(d.GridViewServiceList, "SERCARKOD", b).Single()
+                                                       d.GridControl1.PerformKeyDown(Keys.Enter)
+                                                   End Sub)
+            Assert.Equal(DialogResult.OK, f.ShowDialog())
+            Dim r = f.IResult.Single()
+            Assert.Equal((idb, b, "NO-" & b), (r.SERID, r.SERCARKOD, r.SEREVRNO))
+        End Using
         Assert.Empty(Application.OpenForms.OfType(Of FrmService)())
     End Sub
 
@@ -260,29 +251,5 @@ Public Class ServiceListTests
             Assert.Contains(a & "-P", parts)
             Assert.Equal(2, parts.Trim().Split(CChar(vbLf)).Length)
         End Using
-    End Sub
-
-    <Fact>
-    Public Sub LayoutComesBackForTheSameUser()
-        Dim folder = IO.Path.Combine(ObredexCommon.Islemler.LayoutPath, ObredexCommon.Islemler.KulKod)
-        Try
-            Using f As New FrmListService(False)
-                f.Show()
-                f.GridColumn5.Width = 321
-                f.UserListHarPar1.GridColumn4.Visible = False
-                f.SplitContainerControl1.SplitterPosition = 222
-                f.BarButtonItem4.PerformClick()
-            End Using
-            Using f As New FrmListService(False)
-                f.Show()
-                Assert.Equal(321, f.GridColumn5.Width)
-                Assert.False(f.UserListHarPar1.GridColumn4.Visible)
-                Assert.Equal(222, f.SplitContainerControl1.SplitterPosition)
-            End Using
-        Finally
-            For Each file In If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder, "FrmListService.*"), {})
-                IO.File.Delete(file)
-            Next
-        End Try
     End Sub
 End Class

@@ -7,19 +7,21 @@ Public Class StartTests
 
     <Fact>
     Public Sub EachMenuButtonOpensItsWindowWithNoError()
+        Dim windows As New List(Of Type)
         Using menu = QuaveRex.Program.MenuForm()
             menu.Show()
-            Dim buttons = menu.Controls(0).Controls.OfType(Of Button)().ToList()
-            Assert.Equal(11, buttons.Count)
-            For Each button In buttons
+            For Each button In menu.Controls(0).Controls.OfType(Of Button)()
                 Dim before = Application.OpenForms.Count
                 button.PerformClick()
                 Application.DoEvents()
                 Assert.Equal(before + 1, Application.OpenForms.Count)
                 Dim opened = Application.OpenForms(Application.OpenForms.Count - 1)
+                windows.Add(opened.GetType())
                 Assert.Empty(Messages.Said)
                 opened.Close()
             Next
         End Using
+        Assert.Equal({GetType(FrmListService), GetType(FrmService), GetType(FrmListServiceHar), GetType(FrmListHarPar), GetType(FrmDashboardService),
+                      GetType(FrmArizaTan), GetType(FrmEkipTan), GetType(FrmAracTan), GetType(FrmGonderiTan), GetType(FrmKategoriTan), GetType(FrmSeriNoTan)}, windows)
     End Sub
 End Class

@@ -147,7 +147,6 @@ VALUES (@p0,@p1,@p2,0,0,0,120,'20240502','10:30','2',3,N'ziyaret') SELECT SCOPE_
 
     <Fact>
     Public Sub CodeAndCurrencyPickersFillTheFocusedRow()
-        File.WriteAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DovizKurlari.txt"), {"EURO=35.5", "USD=32.25"})
         Using f = Ac(Istek())
             f.txtdurum.EditValue = CInt(ServiceStates.Tamamlandi)
             f.GridView1.FocusedRowHandle = 0
@@ -223,6 +222,13 @@ VALUES (@p0,@p1,@p2,0,0,0,120,'20240502','10:30','2',3,N'ziyaret') SELECT SCOPE_
 
             f.btnOtomatikGenislik.PerformClick()
             f.btnSutunSecimi.PerformClick()
+            Using secim = Application.OpenForms.Cast(Of Form)().Last()
+                Dim kutu = secim.Controls.OfType(Of CheckedListBox)().Single()
+                kutu.SetItemChecked(kutu.Items.IndexOf("Döviz Kuru"), False)
+                Assert.False(f.GridColumn11.Visible)
+                kutu.SetItemChecked(kutu.Items.IndexOf("Döviz Kuru"), True)
+                Assert.True(f.GridColumn11.Visible)
+            End Using
             f.GridView1.FocusedRowHandle = 1
             f.btnDetay.PerformClick()
             Using d = Acik(Of ObredexStokForms.FrmDetayStk)()
@@ -242,11 +248,13 @@ VALUES (@p0,@p1,@p2,0,0,0,120,'20240502','10:30','2',3,N'ziyaret') SELECT SCOPE_
         Using f = Ac(serId)
             f.txtdurum.EditValue = CInt(ServiceStates.Tamamlandi)
             f.txtaciklama.Text = "ilk"
+            f.txtGonderiTipi.ItemIndex = 0
             Yaz(f, 0, "FLT-01", 2)
             Yaz(f, 1, "SRV-ISC", 1, Eta.KodTipi.Hizmet)
             f.BarButtonItem1.PerformClick()
             Dim aktId = Sayi("SELECT SERAKTID FROM TSERVISAKT WHERE SERAKTSERID=@p0", serId)
             Assert.Equal(aktId.ToString, f.txtRefNo.Text)
+            Assert.Equal(f.txtGonderiTipi.EditValue, TestServer.Sql("SELECT SERAKTGONTIP FROM TSERVISAKT WHERE SERAKTID=@p0", aktId))
             Assert.Equal(1, DirectCast(f.GridControl2.DataSource, DataTable).Rows.Count)
             Assert.Equal(2, Sayi("SELECT COUNT(*) FROM TSERVISHARPAR WHERE SERHARPARFISID=@p0", aktId))
             Assert.Equal(300D, CDec(TestServer.Sql("SELECT SERHARPARTUTAR FROM TSERVISHARPAR WHERE SERHARPARFISID=@p0 AND SERHARPARKOD='FLT-01'", aktId)))
@@ -325,12 +333,12 @@ VALUES (@p0,@p1,@p2,0,0,0,120,'20240502','10:30','2',3,N'ziyaret') SELECT SCOPE_
         Assert.Equal({"FLT-01", "YAG-1"}, {Hucre(f, 0, "SERHARPARKOD"), Hucre(f, 1, "SERHARPARKOD")})
         Assert.Equal(120, CInt(f.txtcikiskm.EditValue))
 
-        ' New asks while there are unsaved changes; Cancel keeps the visit.
-        f.txtdurum.EditValue = CInt(ServiceStates.Tamamlandi)
+        ' New asks after an edit of the description alone; Cancel keeps the edit.
+        f.txtaciklama.Text = "değişti"
         Messages.Answer = Function(t) DialogResult.Cancel
         f.BarButtonItem3.PerformClick()
         Assert.Equal({"Kaydedilmemiş Değişiklikler Var, Yeni Kayıt Açılsın mı ?"}, Messages.Said)
-        Assert.Equal(plan.ToString, f.txtRefNo.Text)
+        Assert.Equal((plan.ToString, "değişti"), (f.txtRefNo.Text, f.txtaciklama.Text))
         Messages.Answer = Function(t) DialogResult.OK
         f.BarButtonItem3.PerformClick()
         Assert.Equal("", f.txtRefNo.Text)
@@ -412,15 +420,17 @@ VALUES (@p0,@p1,@p2,0,0,0,120,'20240502','10:30','2',3,N'ziyaret') SELECT SCOPE_
                 Dim depo = Acik(Of ObredexStokForms.FrmDepoTalep)()
                 Assert.Equal(f.txtservisno.Text, depo.txtEvrNo.Text)
                 Assert.Equal(idler, SatirIdleri(depo))
-                ' The document-number button picks a request from the list and passes it on.
+                ' The document-number button picks another request from the list and passes it on.
+                Dim kod = Code("DP")
+                Dim baska = Request(kod, Today)
+                TestServer.Sql("UPDATE TSERVIS SET SERNO=@p1 WHERE SERID=@p0", baska, "NO-" & kod)
                 TestServer.OnDialog(Of FrmListService)(Sub(l)
-                                                           Dim h = Enumerable.Range(0, l.GridViewServiceList.DataRowCount).First(Function(i) CInt(l.GridViewServiceList.GetRowCellValue(i, "SERID")) = serId)
-                                                           l.GridViewServiceList.FocusedRowHandle = h
+                                                           l.GridViewServiceList.FocusedRowHandle = RowsOf(l.GridViewServiceList, "SERID", baska).Single()
                                                            l.GridControl1.PerformDoubleClick()
                                                        End Sub)
                 depo.txtEvrNo.PerformClick(0)
-                Assert.Equal(f.txtservisno.Text, depo.txtEvrNo.Text)
-                Assert.Contains("Anadolu Makina", depo.lblBilgi.Text)
+                Assert.Equal("NO-" & kod, depo.txtEvrNo.Text)
+                Assert.EndsWith(": " & kod, depo.lblBilgi.Text)
                 depo.Close()
 
                 f.txtdurum.EditValue = CInt(ServiceStates.Tamamlandi)

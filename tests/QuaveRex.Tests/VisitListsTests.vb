@@ -49,17 +49,32 @@ Public Class VisitListsTests
         Dim va = Visit(ida, #8/3/2031#, 2), vb = Visit(idb, #8/4/2031#, 4)
         Using f As New FrmListServiceHar(False)
             f.Show()
-            For Each open As Action In {AddressOf f.GridControl2.PerformDoubleClick, Sub() f.GridControl2.PerformKeyDown(Keys.Enter)}
-                For Each pair In {(ida, va, 2), (idb, vb, 4)}
-                    f.GridView2.FocusedRowHandle = RowsOf(f.GridView2, "SERAKTID", pair.Item2).Single()
-                    open()
-                    Using v = Opened(Of FrmAktServis)()
-                        Assert.Equal((pair.Item1.ToString(), pair.Item2.ToString()), (v.txtSerID.Text, v.txtAktId.Text))
-                        Assert.Equal(pair.Item3, CInt(v.txtdurum.EditValue))
-                    End Using
-                Next
+            For Each pair In {(ida, va, 2, CType(AddressOf f.GridControl2.PerformDoubleClick, Action)), (idb, vb, 4, Sub() f.GridControl2.PerformKeyDown(Keys.Enter))}
+                f.GridView2.FocusedRowHandle = RowsOf(f.GridView2, "SERAKTID", pair.Item2).Single()
+                pair.Item4()
+                Using v = Opened(Of FrmAktServis)()
+                    Assert.Equal((pair.Item1.ToString(), pair.Item2.ToString(), pair.Item3), (v.txtSerID.Text, v.txtAktId.Text, CInt(v.txtdurum.EditValue)))
+                End Using
             Next
             Assert.Empty(Messages.Said)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FilterRowKeepsTheVisitsOfTheTypedTeam()
+        Dim ekip = Code("Ekip"), id = Request(Code("F"), #8/7/2031#)
+        Dim mine = Visit(id, #8/7/2031#, 1, Define("TSERVISEKIP", "EKIPACIK", ekip))
+        Visit(id, #8/7/2031#, 1, Define("TSERVISEKIP", "EKIPACIK", Code("Ekip")))
+        Using f As New FrmListServiceHar(False)
+            f.Show()
+            Dim all = f.GridView2.DataRowCount
+            Dim box = f.GridControl2.Controls.Find("SERAKTEKIP", True).Single()
+            box.Text = ekip
+            Assert.Equal({mine}, Enumerable.Range(0, f.GridView2.DataRowCount).Select(Function(i) CInt(f.GridView2.GetRowCellValue(i, "SERAKTID"))))
+            box.Text = "yok"
+            Assert.Equal(0, f.GridView2.DataRowCount)
+            box.Text = ""
+            Assert.Equal(all, f.GridView2.DataRowCount)
         End Using
     End Sub
 

@@ -73,10 +73,10 @@ Namespace ObredexCommon
         End Property
 
         Public NotInheritable Class Path
-            ''' <summary>The service document folder, ending with a separator.</summary>
+            ''' <summary>The service document folder, ending with a separator; a relative one lies in the program's start folder, as the module's own document window builds it.</summary>
             Public Shared ReadOnly Property ServisDocumentPath As String
                 Get
-                    Dim p = Tam(Ayar("ServisDocumentPath"))
+                    Dim p = System.IO.Path.Combine(Application.StartupPath, Ayar("ServisDocumentPath"))
                     Return If(p.EndsWith("\") OrElse p.EndsWith("/"), p, p & "\")
                 End Get
             End Property
