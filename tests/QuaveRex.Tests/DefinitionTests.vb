@@ -1,4 +1,7 @@
 Imports System.IO
+Imports DevExpress.XtraBars
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Views.Grid
 Imports ObredexCommon.Obredex.Editors
 Imports ObredexCariForms
@@ -39,246 +42,137 @@ Public Class DefinitionTests
         Return CInt(TestServer.Sql("SELECT COUNT(*) FROM " & table & " WHERE " & where, values))
     End Function
 
-    ' ---------------------------------------------------------------- FrmAracTan (vehicles)
+    ' ---------------------------------------------------------------- FrmAracTan, FrmGonderiTan, FrmKategoriTan (vehicles, shipment types, request categories)
 
-    <Fact>
-    Public Sub AracListsSavesLoadsAndUpdates()
-        TestServer.Sql("INSERT INTO TSERVISTANARAC (SERARACPLAKA, SERARACMARKA) VALUES ('06 DEF 901', 'Ford')")
-        Using f = Open(Of FrmAracTan)("Araç Tanımları")
-            Assert.True(Focus(f.GridView1, "SERARACPLAKA", "06 DEF 901") >= 0)
-            f.txtplaka.Text = " 06 DEF 902 " : f.txtmarka.Text = "Fiat" : f.txtmodelyili.Text = "2020"
-            f.BarButtonItem1.PerformClick()
+    ''' <summary>A definition window as the common steps use it: its list, key text box, buttons and export group, and its table and key
+    ''' field. Close is left out where the window doesn't ask on close.</summary>
+    Private Class DefinitionWindow
+        Public List As GridView, Grid As GridControl, Key As TextEdit, Export As GroupControl, Save, [New], Delete, Close As BarItem
+        Public Table, Field As String
+    End Class
+
+    Private Shared Function Window(f As FrmAracTan) As DefinitionWindow
+        Return New DefinitionWindow With {.List = f.GridView1, .Grid = f.GridControl1, .Key = f.txtplaka, .Export = f.GroupControl2,
+            .Save = f.BarButtonItem1, .[New] = f.BarButtonItem2, .Delete = f.btnSil, .Table = "TSERVISTANARAC", .Field = "SERARACPLAKA"}
+    End Function
+
+    Private Shared Function Window(f As FrmGonderiTan) As DefinitionWindow
+        Return New DefinitionWindow With {.List = f.GridView1, .Grid = f.GridControl1, .Key = f.txtaciklama, .Export = f.GroupControl2,
+            .Save = f.btnKaydet, .[New] = f.btnYeni, .Delete = f.btnSil, .Close = f.btnKapat, .Table = "TSERVISGONTIP", .Field = "GONTIPACIKLAMA"}
+    End Function
+
+    Private Shared Function Window(f As FrmKategoriTan) As DefinitionWindow
+        Return New DefinitionWindow With {.List = f.GridView1, .Grid = f.GridControl1, .Key = f.txtaciklama, .Export = f.GroupControl2,
+            .Save = f.btnKaydet, .[New] = f.btnYeni, .Delete = f.btnSil, .Close = f.btnKapat, .Table = "TSERVISTANTIP", .Field = "SERTIPACIKLAMA"}
+    End Function
+
+    ''' <summary>In the open window: lists and exports row text+1, saves text+2 trimmed (with what the other boxes hold), loads it, lets
+    ''' loaded check and change the other boxes, and renames it text+3 in place; deletes text+1 after asking; asks before clearing text+4
+    ''' and, where it asks, before closing; then closes the window.</summary>
+    Private Shared Sub CommonSteps(window As DefinitionWindow, text As String, Optional loaded As Action = Nothing)
+        Dim rows = Function(n As Integer) Count(window.Table, window.Field & "=@p0", text & n)
+        Dim load = Sub(n As Integer)
+                       Focus(window.List, window.Field, text & n)
+                       window.Grid.PerformDoubleClick()
+                   End Sub
+        Using shown = window.Grid.FindForm()
+            Assert.True(Focus(window.List, window.Field, text & 1) >= 0)
+            Assert.Contains(text & 1, Exported(Sub() window.Export.PerformButtonClick(0)))
+            window.Key.Text = " " & text & "2 "
+            window.Save.PerformClick()
             Assert.Equal({"Kayıt Edilsin mi ?", "Kayıt Edildi ..."}, Messages.Said)
-            Assert.Equal(1, Count("TSERVISTANARAC", "SERARACPLAKA='06 DEF 902' AND SERARACMARKA='Fiat'"))
-            Assert.Equal("", f.txtplaka.Text)
-            Focus(f.GridView1, "SERARACPLAKA", "06 DEF 902")
-            f.GridControl1.PerformDoubleClick()
-            Assert.Equal(("Fiat", "2020", True), (f.txtmarka.Text, f.txtmodelyili.Text, f.btnSil.Enabled))
-            f.txtmarka.Text = "Fiat Doblo"
-            f.BarButtonItem1.PerformClick()
-            Assert.Equal(1, Count("TSERVISTANARAC", "SERARACPLAKA='06 DEF 902' AND SERARACMARKA='Fiat Doblo'"))
-            Assert.Equal(1, Count("TSERVISTANARAC", "SERARACPLAKA='06 DEF 902'"))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub AracNewAsksAndClears()
-        Using f = Open(Of FrmAracTan)("Araç Tanımları")
-            f.txtplaka.Text = "06 DEF 903"
+            Assert.Equal((1, ""), (rows(2), window.Key.Text))
+            load(2)
+            Assert.True(window.Delete.Enabled)
+            loaded?.Invoke()
+            window.Key.Text = text & 3
+            window.Save.PerformClick()
+            Assert.Equal((0, 1), (rows(2), rows(3)))
+            load(1)
             Answer(False)
-            f.BarButtonItem2.PerformClick()
-            Assert.Equal("06 DEF 903", f.txtplaka.Text)
+            window.Delete.PerformClick()
+            Assert.Equal(1, rows(1))
             Answer(True)
-            f.BarButtonItem2.PerformClick()
-            Assert.Equal({"Kaydedilmemiş Değişiklikler Var, Yeni Kayıt Açılsın mı ?"}, Messages.Said)
-            Assert.Equal("", f.txtplaka.Text)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub AracDeletesAfterAsking()
-        TestServer.Sql("INSERT INTO TSERVISTANARAC (SERARACPLAKA) VALUES ('06 DEF 904')")
-        Using f = Open(Of FrmAracTan)("Araç Tanımları")
-            Focus(f.GridView1, "SERARACPLAKA", "06 DEF 904")
-            f.GridControl1.PerformDoubleClick()
-            Answer(False)
-            f.btnSil.PerformClick()
-            Assert.Equal(1, Count("TSERVISTANARAC", "SERARACPLAKA='06 DEF 904'"))
-            Answer(True)
-            f.btnSil.PerformClick()
+            window.Delete.PerformClick()
             Assert.Equal({"Kayıt Silinsin mi ?", "Kayıt Silindi ..."}, Messages.Said)
-            Assert.Equal(0, Count("TSERVISTANARAC", "SERARACPLAKA='06 DEF 904'"))
-            Assert.Equal(-1, Focus(f.GridView1, "SERARACPLAKA", "06 DEF 904"))
+            Assert.Equal((0, -1), (rows(1), Focus(window.List, window.Field, text & 1)))
+            window.Key.Text = text & 4
+            Answer(False)
+            window.[New].PerformClick()
+            If window.Close IsNot Nothing Then window.Close.PerformClick() : Assert.True(shown.Visible)
+            Assert.Equal(text & 4, window.Key.Text)
+            Answer(True)
+            window.[New].PerformClick()
+            Assert.Equal("", window.Key.Text)
+            If window.Close IsNot Nothing Then window.Close.PerformClick() : Assert.True(shown.IsDisposed)
+            Assert.Equal({"Kaydedilmemiş Değişiklikler Var, Yeni Kayıt Açılsın mı ?"}, Messages.Said)
+        End Using
+    End Sub
+
+    ''' <summary>In the open window: saving with no key and deleting row text, which is in use, are refused, the window saying said;
+    ''' no row comes or goes. Then closes the window.</summary>
+    Private Shared Sub Refuses(window As DefinitionWindow, text As String, ParamArray said() As String)
+        Using shown = window.Grid.FindForm()
+            Dim before = Count(window.Table, "1=1")
+            window.Key.Text = ""
+            window.Save.PerformClick()
+            Assert.Equal(before, Count(window.Table, "1=1"))
+            Focus(window.List, window.Field, text)
+            window.Grid.PerformDoubleClick()
+            window.Delete.PerformClick()
+            Assert.Equal(said, Messages.Said)
+            Assert.Equal(1, Count(window.Table, window.Field & "=@p0", text))
         End Using
     End Sub
 
     <Fact>
-    Public Sub AracExportsItsList()
-        TestServer.Sql("INSERT INTO TSERVISTANARAC (SERARACPLAKA) VALUES ('06 DEF 905')")
-        Using f = Open(Of FrmAracTan)("Araç Tanımları")
-            Assert.Contains("06 DEF 905", Exported(Sub() f.GroupControl2.PerformButtonClick(0)))
-        End Using
+    Public Sub AracListsExportsSavesLoadsUpdatesDeletesAndClearsAfterAsking()
+        Define("TSERVISTANARAC", "SERARACPLAKA", "06 DEF 901")
+        Dim f = Open(Of FrmAracTan)("Araç Tanımları")
+        f.txtmarka.Text = "Fiat" : f.txtmodelyili.Text = "2020"
+        CommonSteps(Window(f), "06 DEF 90", Sub()
+                                                Assert.Equal(("Fiat", "2020"), (f.txtmarka.Text, f.txtmodelyili.Text))
+                                                f.txtmarka.Text = "Fiat Doblo"
+                                            End Sub)
+        Assert.Equal(1, Count("TSERVISTANARAC", "SERARACPLAKA='06 DEF 903' AND SERARACMARKA='Fiat Doblo'"))
     End Sub
 
     <Fact>
     Public Sub AracRefusesNoPlateADuplicatePlateAndDeletingAVehicleInUse()
-        TestServer.Sql("INSERT INTO TSERVISTANARAC (SERARACPLAKA) VALUES ('06 DEF 906')")
-        Dim id = TestServer.Sql("SELECT SERARACID FROM TSERVISTANARAC WHERE SERARACPLAKA='06 DEF 906'")
-        TestServer.Sql("INSERT INTO TSERVISAKT (SERAKTSERID, SERAKTARAC) VALUES (0, @p0)", id)
-        Using f = Open(Of FrmAracTan)("Araç Tanımları")
-            Dim before = Count("TSERVISTANARAC", "1=1")
-            f.txtmarka.Text = "Opel"
-            f.BarButtonItem1.PerformClick()
-            f.txtplaka.Text = "06DEF906"
-            f.BarButtonItem1.PerformClick()
-            Assert.Equal({"Lütfen Araç Plakası Giriniz ...", "Kayıt Edilsin mi ?", "Plaka Daha Önce Tanımlanmış ..."}, Messages.Said)
-            Assert.Equal(before, Count("TSERVISTANARAC", "1=1"))
-            Focus(f.GridView1, "SERARACPLAKA", "06 DEF 906")
-            f.GridControl1.PerformDoubleClick()
-            Messages.Said.Clear()
-            f.btnSil.PerformClick()
-            Assert.Equal({"06 DEF 906 Plakalı Araç Serviste Kullanılmaktadır, Silinemez ..."}, Messages.Said)
-            Assert.Equal(1, Count("TSERVISTANARAC", "SERARACID=@p0", id))
-        End Using
-    End Sub
-
-    ' ---------------------------------------------------------------- FrmGonderiTan (shipment types)
-
-    <Fact>
-    Public Sub GonderiListsSavesLoadsAndUpdates()
-        TestServer.Sql("INSERT INTO TSERVISGONTIP (GONTIPACIKLAMA) VALUES ('Kargo G1')")
-        Using f = Open(Of FrmGonderiTan)("Gönderi Tipleri")
-            Assert.True(Focus(f.GridView1, "GONTIPACIKLAMA", "Kargo G1") >= 0)
-            f.txtaciklama.Text = "Kurye G2"
-            f.btnKaydet.PerformClick()
-            Assert.Equal({"Kayıt Edilsin mi ?", "Kayıt Edildi ..."}, Messages.Said)
-            Assert.Equal(1, Count("TSERVISGONTIP", "GONTIPACIKLAMA='Kurye G2'"))
-            Focus(f.GridView1, "GONTIPACIKLAMA", "Kurye G2")
-            f.GridControl1.PerformDoubleClick()
-            Assert.True(f.btnSil.Enabled)
-            f.txtaciklama.Text = "Kurye G3"
-            f.btnKaydet.PerformClick()
-            Assert.Equal(0, Count("TSERVISGONTIP", "GONTIPACIKLAMA='Kurye G2'"))
-            Assert.Equal(1, Count("TSERVISGONTIP", "GONTIPACIKLAMA='Kurye G3'"))
-        End Using
+        TestServer.Sql("INSERT INTO TSERVISAKT (SERAKTSERID, SERAKTARAC) VALUES (0, @p0)", Define("TSERVISTANARAC", "SERARACPLAKA", "06 DEF 906"))
+        Dim f = Open(Of FrmAracTan)("Araç Tanımları")
+        f.txtplaka.Text = "06DEF906"
+        f.BarButtonItem1.PerformClick()
+        Assert.Equal(0, Count("TSERVISTANARAC", "SERARACPLAKA='06DEF906'"))
+        Refuses(Window(f), "06 DEF 906", "Kayıt Edilsin mi ?", "Plaka Daha Önce Tanımlanmış ...", "Lütfen Araç Plakası Giriniz ...",
+                "06 DEF 906 Plakalı Araç Serviste Kullanılmaktadır, Silinemez ...")
     End Sub
 
     <Fact>
-    Public Sub GonderiNewAndCloseAskWithUnsavedChanges()
-        Dim f = Open(Of FrmGonderiTan)("Gönderi Tipleri")
-        f.txtaciklama.Text = "Elden G4"
-        Answer(False)
-        f.btnYeni.PerformClick()
-        f.btnKapat.PerformClick()
-        Assert.True(f.Visible)
-        Assert.Equal("Elden G4", f.txtaciklama.Text)
-        Answer(True)
-        f.btnYeni.PerformClick()
-        Assert.Equal("", f.txtaciklama.Text)
-        f.btnKapat.PerformClick()
-        Assert.Equal({"Kaydedilmemiş Değişiklikler Var, Yeni Kayıt Açılsın mı ?"}, Messages.Said)
-        Assert.True(f.IsDisposed)
-    End Sub
-
-    <Fact>
-    Public Sub GonderiDeletesAfterAsking()
-        TestServer.Sql("INSERT INTO TSERVISGONTIP (GONTIPACIKLAMA) VALUES ('Kargo G5')")
-        Using f = Open(Of FrmGonderiTan)("Gönderi Tipleri")
-            Focus(f.GridView1, "GONTIPACIKLAMA", "Kargo G5")
-            f.GridControl1.PerformDoubleClick()
-            Answer(False)
-            f.btnSil.PerformClick()
-            Assert.Equal(1, Count("TSERVISGONTIP", "GONTIPACIKLAMA='Kargo G5'"))
-            Answer(True)
-            f.btnSil.PerformClick()
-            Assert.Equal({"Kayıt Silinsin mi ?", "Kayıt Silindi ..."}, Messages.Said)
-            Assert.Equal(0, Count("TSERVISGONTIP", "GONTIPACIKLAMA='Kargo G5'"))
-            Assert.Equal(-1, Focus(f.GridView1, "GONTIPACIKLAMA", "Kargo G5"))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub GonderiExportsItsList()
-        TestServer.Sql("INSERT INTO TSERVISGONTIP (GONTIPACIKLAMA) VALUES ('Kargo G6')")
-        Using f = Open(Of FrmGonderiTan)("Gönderi Tipleri")
-            Assert.Contains("Kargo G6", Exported(Sub() f.GroupControl2.PerformButtonClick(0)))
-        End Using
+    Public Sub GonderiListsExportsSavesLoadsUpdatesDeletesClearsAndClosesAfterAsking()
+        Define("TSERVISGONTIP", "GONTIPACIKLAMA", "Kargo G1")
+        CommonSteps(Window(Open(Of FrmGonderiTan)("Gönderi Tipleri")), "Kargo G")
     End Sub
 
     <Fact>
     Public Sub GonderiRefusesNoDescriptionAndDeletingATypeInUse()
-        TestServer.Sql("INSERT INTO TSERVISGONTIP (GONTIPACIKLAMA) VALUES ('Kargo G7')")
-        Dim id = TestServer.Sql("SELECT GONTIPID FROM TSERVISGONTIP WHERE GONTIPACIKLAMA='Kargo G7'")
-        TestServer.Sql("INSERT INTO TSERVISAKT (SERAKTSERID, SERAKTGONTIP) VALUES (0, @p0)", id)
-        Using f = Open(Of FrmGonderiTan)("Gönderi Tipleri")
-            Dim before = Count("TSERVISGONTIP", "1=1")
-            f.btnKaydet.PerformClick()
-            Assert.Equal(before, Count("TSERVISGONTIP", "1=1"))
-            Focus(f.GridView1, "GONTIPACIKLAMA", "Kargo G7")
-            f.GridControl1.PerformDoubleClick()
-            f.btnSil.PerformClick()
-            Assert.Equal({"Lütfen Gönderi Tipi Açıklaması Giriniz ...", "Silmek İstediğiniz Gönderi Tipi Mevcut Bir Aktivite'de Kullanılmaktadır, Silinemez ..."}, Messages.Said)
-            Assert.Equal(1, Count("TSERVISGONTIP", "GONTIPID=@p0", id))
-        End Using
-    End Sub
-
-    ' ---------------------------------------------------------------- FrmKategoriTan (request categories)
-
-    <Fact>
-    Public Sub KategoriListsSavesLoadsAndUpdates()
-        TestServer.Sql("INSERT INTO TSERVISTANTIP (SERTIPACIKLAMA, SERTIPTIPI) VALUES ('Montaj K1', 1)")
-        Using f = Open(Of FrmKategoriTan)("Servis Kategorileri")
-            Assert.True(Focus(f.GridView1, "SERTIPACIKLAMA", "Montaj K1") >= 0)
-            f.txtaciklama.Text = "Bakım K2"
-            f.btnKaydet.PerformClick()
-            Assert.Equal({"Kayıt Edilsin mi ?", "Kayıt Edildi ..."}, Messages.Said)
-            Assert.Equal(1, Count("TSERVISTANTIP", "SERTIPACIKLAMA='Bakım K2' AND SERTIPTIPI=1"))
-            Focus(f.GridView1, "SERTIPACIKLAMA", "Bakım K2")
-            f.GridControl1.PerformDoubleClick()
-            Assert.True(f.btnSil.Enabled)
-            f.txtaciklama.Text = "Bakım K3"
-            f.btnKaydet.PerformClick()
-            Assert.Equal(0, Count("TSERVISTANTIP", "SERTIPACIKLAMA='Bakım K2'"))
-            Assert.Equal(1, Count("TSERVISTANTIP", "SERTIPACIKLAMA='Bakım K3'"))
-        End Using
+        TestServer.Sql("INSERT INTO TSERVISAKT (SERAKTSERID, SERAKTGONTIP) VALUES (0, @p0)", Define("TSERVISGONTIP", "GONTIPACIKLAMA", "Kargo G7"))
+        Refuses(Window(Open(Of FrmGonderiTan)("Gönderi Tipleri")), "Kargo G7", "Lütfen Gönderi Tipi Açıklaması Giriniz ...",
+                "Silmek İstediğiniz Gönderi Tipi Mevcut Bir Aktivite'de Kullanılmaktadır, Silinemez ...")
     End Sub
 
     <Fact>
-    Public Sub KategoriNewAndCloseAskWithUnsavedChanges()
-        Dim f = Open(Of FrmKategoriTan)("Servis Kategorileri")
-        f.txtaciklama.Text = "Arıza K4"
-        Answer(False)
-        f.btnYeni.PerformClick()
-        f.btnKapat.PerformClick()
-        Assert.True(f.Visible)
-        Answer(True)
-        f.btnYeni.PerformClick()
-        Assert.Equal("", f.txtaciklama.Text)
-        f.btnKapat.PerformClick()
-        Assert.Equal({"Kaydedilmemiş Değişiklikler Var, Yeni Kayıt Açılsın mı ?"}, Messages.Said)
-        Assert.True(f.IsDisposed)
-    End Sub
-
-    <Fact>
-    Public Sub KategoriDeletesAfterAsking()
-        TestServer.Sql("INSERT INTO TSERVISTANTIP (SERTIPACIKLAMA, SERTIPTIPI) VALUES ('Montaj K5', 1)")
-        Using f = Open(Of FrmKategoriTan)("Servis Kategorileri")
-            Focus(f.GridView1, "SERTIPACIKLAMA", "Montaj K5")
-            f.GridControl1.PerformDoubleClick()
-            Answer(False)
-            f.btnSil.PerformClick()
-            Assert.Equal(1, Count("TSERVISTANTIP", "SERTIPACIKLAMA='Montaj K5'"))
-            Answer(True)
-            f.btnSil.PerformClick()
-            Assert.Equal({"Kayıt Silinsin mi ?", "Kayıt Silindi ..."}, Messages.Said)
-            Assert.Equal(0, Count("TSERVISTANTIP", "SERTIPACIKLAMA='Montaj K5'"))
-            Assert.Equal(-1, Focus(f.GridView1, "SERTIPACIKLAMA", "Montaj K5"))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub KategoriExportsItsList()
-        TestServer.Sql("INSERT INTO TSERVISTANTIP (SERTIPACIKLAMA, SERTIPTIPI) VALUES ('Montaj K6', 1)")
-        Using f = Open(Of FrmKategoriTan)("Servis Kategorileri")
-            Assert.Contains("Montaj K6", Exported(Sub() f.GroupControl2.PerformButtonClick(0)))
-        End Using
+    Public Sub KategoriListsExportsSavesLoadsUpdatesDeletesClearsAndClosesAfterAsking()
+        Define("TSERVISTANTIP", "SERTIPACIKLAMA", "Montaj K1")
+        CommonSteps(Window(Open(Of FrmKategoriTan)("Servis Kategorileri")), "Montaj K")
+        Assert.Equal(1, Count("TSERVISTANTIP", "SERTIPACIKLAMA='Montaj K3' AND SERTIPTIPI=1"))
     End Sub
 
     <Fact>
     Public Sub KategoriRefusesNoDescriptionAndDeletingACategoryInUse()
-        TestServer.Sql("INSERT INTO TSERVISTANTIP (SERTIPACIKLAMA, SERTIPTIPI) VALUES ('Montaj K7', 1)")
-        Dim id = TestServer.Sql("SELECT SERTIPID FROM TSERVISTANTIP WHERE SERTIPACIKLAMA='Montaj K7'")
-        TestServer.Sql("INSERT INTO TSERVIS (SERNO, SERKATEGORI) VALUES ('K7', @p0)", id)
-        Using f = Open(Of FrmKategoriTan)("Servis Kategorileri")
-            Dim before = Count("TSERVISTANTIP", "1=1")
-            f.btnKaydet.PerformClick()
-            Assert.Equal(before, Count("TSERVISTANTIP", "1=1"))
-            Focus(f.GridView1, "SERTIPACIKLAMA", "Montaj K7")
-            f.GridControl1.PerformDoubleClick()
-            f.btnSil.PerformClick()
-            Assert.Equal({"Lütfen Kategori Açıklaması Giriniz ...", "Mevcutta Bir Serviste Kullanılmaktadır, Silinemez ..."}, Messages.Said)
-            Assert.Equal(1, Count("TSERVISTANTIP", "SERTIPID=@p0", id))
-        End Using
+        TestServer.Sql("INSERT INTO TSERVIS (SERNO, SERKATEGORI) VALUES ('K7', @p0)", Define("TSERVISTANTIP", "SERTIPACIKLAMA", "Montaj K7"))
+        Refuses(Window(Open(Of FrmKategoriTan)("Servis Kategorileri")), "Montaj K7", "Lütfen Kategori Açıklaması Giriniz ...",
+                "Mevcutta Bir Serviste Kullanılmaktadır, Silinemez ...")
     End Sub
 
     ''' <summary>Answers the next picker of type T with the row whose field holds value, after click opens it.</summary>
