@@ -126,7 +126,7 @@ Namespace DevExpress.XtraGrid.Columns
             End Get
             Set(value As Boolean)
                 If value = Visible Then Return
-                VisibleIndex = If(value, If(View Is Nothing, 0, View.VisibleColumns.Count), -1)
+                VisibleIndex = If(value, If(View Is Nothing, 0, View.VisibleColumns.Select(Function(c) c.VisibleIndex + 1).DefaultIfEmpty(0).Max()), -1)
             End Set
         End Property
         ''' <summary>The text a cell of this column shows for a value.</summary>
@@ -635,8 +635,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Next
             MyBase.ClearColumnsFilter()
         End Sub
+        ''' <summary>Shows the rows again; an open cell editor shows its cell's value as it is now.</summary>
         Protected Overrides Sub RefreshView()
-            If grid.DataSource IsNot Rows Then ColumnsChanged() Else grid.Invalidate()
+            If grid.DataSource IsNot Rows Then ColumnsChanged() : Return
+            If grid.IsCurrentCellInEditMode Then grid.RefreshEdit()
+            grid.Invalidate()
         End Sub
         Protected Overrides Sub ShowFocus()
             If Not IsValidRowHandle(focused) OrElse focused >= grid.Rows.Count OrElse grid.Columns.Count = 0 Then Return
