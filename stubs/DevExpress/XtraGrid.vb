@@ -523,6 +523,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             AddHandler grid.CellFormatting, AddressOf FormatCell
             AddHandler grid.CellPainting, AddressOf PaintCell
             AddHandler grid.CellMouseClick, AddressOf CellClick
+            AddHandler grid.EditingControlShowing, AddressOf ShowEditor
             AddHandler grid.CellBeginEdit, Sub(s, e) e.Cancel = Not CanEdit(ColumnAt(e.ColumnIndex))
             AddHandler grid.CellValueChanged, AddressOf GridCellValueChanged
             AddHandler grid.CurrentCellDirtyStateChanged, Sub() If TypeOf grid.CurrentCell Is DataGridViewCheckBoxCell Then grid.CommitEdit(DataGridViewDataErrorContexts.Commit)
@@ -780,6 +781,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim w = grid.Columns(e.ColumnIndex).Width
             Dim k = bs.Count - 1 - (w - 1 - e.X) \ ButtonWidth
             If bs.Count > 0 AndAlso k >= 0 AndAlso k < bs.Count Then PerformCellButtonClick(e.RowIndex, ColumnAt(e.ColumnIndex), bs(k).Index)
+        End Sub
+        ''' <summary>An open cell editor leaves the cell's buttons uncovered, so they can still be pressed.</summary>
+        Private Sub ShowEditor(sender As Object, e As DataGridViewEditingControlShowingEventArgs)
+            Dim c = grid.CurrentCell, n = ButtonsOf(c.ColumnIndex).Count
+            If n > 0 Then grid.BeginInvoke(Sub() e.Control.Width = Math.Max(0, grid.GetCellDisplayRectangle(c.ColumnIndex, c.RowIndex, False).Right - n * ButtonWidth - e.Control.Left))
         End Sub
         Private Sub PaintIndicator(sender As Object, e As DataGridViewRowPostPaintEventArgs)
             If Not grid.RowHeadersVisible Then Return
