@@ -618,9 +618,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
             DataChanged()
         End Sub
         Protected Overrides Function Filtered(all As DataView) As DataView
-            Dim active = filters.Where(Function(f) f.Value <> "").ToList()
-            If all Is Nothing OrElse active.Count = 0 Then Return all
+            If all Is Nothing OrElse filters.Values.All(Function(t) t = "") Then Return all
             If filteredRows Is Nothing OrElse filteredRows.Table IsNot all.Table Then
+                Dim active = filters.Where(Function(f) f.Value <> "").ToList()
                 filteredRows = New DataView(all.Table, all.RowFilter, all.Sort, all.RowStateFilter)
                 ' A DataView filters by a predicate through its RowPredicate, which LINQ's AsDataView sets (Mono has no AsDataView).
                 RowPredicate.SetValue(filteredRows, New Predicate(Of DataRow)(Function(r) active.All(Function(f) CellText(f.Key,
