@@ -114,9 +114,8 @@ Partial Public Class FrmAktServis
             Me.txtseri.Text = dr.Item("SERSTKSERINO").ToString.Trim
             Me.txtSerID.Text = dr.Item("SERID").ToString.Trim
 
-            ' The flag must hold a number. 1 turns the warranty switch on; any other number turns
-            ' it off.
-            Dim _IsGaranti As Integer = dr.Item("SERGARANTIFLAG").ToString.Trim
+            ' 1 turns the warranty switch on; any other number, or no flag, turns it off.
+            Dim _IsGaranti As Integer = If(IsDBNull(dr.Item("SERGARANTIFLAG")), "0", dr.Item("SERGARANTIFLAG").ToString.Trim)
             If _IsGaranti = 1 Then
                 Me.chkGaranti.IsOn = True
             Else
@@ -194,7 +193,7 @@ Partial Public Class FrmAktServis
             gridpara.Indicator(45)
             gridpara.EditSettings()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -261,7 +260,7 @@ Partial Public Class FrmAktServis
 
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -337,16 +336,15 @@ Partial Public Class FrmAktServis
 
             If dr.Read Then
 
-                ' Each value goes through ToString before CInt/CDec/CDate, so a NULL column
-                ' reaches the conversion as text that cannot be converted. The catch then reports
-                ' it, and the fields after it keep their earlier values.
-                Me.txtdurum.EditValue = CInt(dr.Item("SERAKTDURUM").ToString)
-                Me.txtekip.EditValue = CInt(dr.Item("SERAKTEKIP").ToString)
-                Me.txtarac.EditValue = CInt(dr.Item("SERAKTARAC").ToString)
-                Me.txtGonderiTipi.EditValue = CInt(dr.Item("SERAKTGONTIP").ToString)
-                Me.txtcikiskm.EditValue = CDec(dr.Item("SERAKTARACKM").ToString)
-                Me.txtbastar.EditValue = CDate(dr.Item("SERAKTBASTAR").ToString)
-                Me.txtbassaat.EditValue = CDate(dr.Item("SERAKTBASSAAT").ToString)
+                ' Each value goes through ToString before CInt/CDec/CDate. A NULL column leaves
+                ' its editor empty.
+                Me.txtdurum.EditValue = If(IsDBNull(dr.Item("SERAKTDURUM")), Nothing, CObj(CInt(dr.Item("SERAKTDURUM").ToString)))
+                Me.txtekip.EditValue = If(IsDBNull(dr.Item("SERAKTEKIP")), Nothing, CObj(CInt(dr.Item("SERAKTEKIP").ToString)))
+                Me.txtarac.EditValue = If(IsDBNull(dr.Item("SERAKTARAC")), Nothing, CObj(CInt(dr.Item("SERAKTARAC").ToString)))
+                Me.txtGonderiTipi.EditValue = If(IsDBNull(dr.Item("SERAKTGONTIP")), Nothing, CObj(CInt(dr.Item("SERAKTGONTIP").ToString)))
+                Me.txtcikiskm.EditValue = If(IsDBNull(dr.Item("SERAKTARACKM")), Nothing, CObj(CDec(dr.Item("SERAKTARACKM").ToString)))
+                Me.txtbastar.EditValue = If(IsDBNull(dr.Item("SERAKTBASTAR")), Nothing, CObj(CDate(dr.Item("SERAKTBASTAR").ToString)))
+                Me.txtbassaat.EditValue = If(IsDBNull(dr.Item("SERAKTBASSAAT")), Nothing, CObj(CDate(dr.Item("SERAKTBASSAAT").ToString)))
                 Me.txtServisSaati.Text = dr.Item("SERAKTSERSAAT").ToString
                 Me.txtMakinaSaati.EditValue = dr.Item("SERAKTMAKSAAT").ToString
                 Me.txtaciklama.Text = dr.Item("SERAKTACIKLAMA").ToString
@@ -367,6 +365,7 @@ Partial Public Class FrmAktServis
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Bekle = False
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub

@@ -82,7 +82,7 @@ Partial Public Class FrmAktServis
 
                     lblbasSaat.Text = "Planlama Saati"
                     lblBasTar.Text = "Planlama Tarihi"
-                    Dim planlamaLabel As String = "Planlama"
+                    Label = "Planlama"
                     GroupControl1.Enabled = True
                     btnSiparis.Enabled = False
                     btnDepoFis.Enabled = True
@@ -388,7 +388,7 @@ VALUES('" & _ID & "',@KOD,@CINS,@BIRIM,'" & Con.DecimalToSting(as_miktar) & "','
 
     ''' <summary>
     ''' Loads the clicked earlier activity and its parts into the form. A negative handle means no
-    ''' data row is focused. Errors here are ignored without a message.
+    ''' data row is focused.
     ''' </summary>
     Private Sub GridControl2_DoubleClick(sender As Object, e As EventArgs) Handles GridControl2.DoubleClick
         Try
@@ -405,7 +405,7 @@ VALUES('" & _ID & "',@KOD,@CINS,@BIRIM,'" & Con.DecimalToSting(as_miktar) & "','
                 GetirParca()
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 

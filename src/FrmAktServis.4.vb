@@ -321,7 +321,7 @@ Partial Public Class FrmAktServis
             FDepoTalep.Show()
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -466,9 +466,9 @@ Partial Public Class FrmAktServis
             ' the paste began.
             Dim Foc As Integer = GridView1.FocusedRowHandle - 1
             For i As Integer = 0 To DT.Rows.Count - 1
-                ' All rows are added before any values are written, so the target handles exist
-                ' when focus moves to them.
-                GridView1.AddNewRow()
+                ' All rows are inserted at the focused row before any values are written, so the
+                ' target handles exist when focus moves to them and no filled row is overwritten.
+                ObredexCommon.Obredex.Views.Grid.ArayaSatir(GridView1)
             Next
             For index = 0 To DT.Rows.Count - 1
                 ' Focus moves to each row before its code is set, because CellValueChanged and

@@ -110,7 +110,7 @@ Public Class FrmListHarPar
             f.Show()
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -126,7 +126,7 @@ Public Class FrmListHarPar
             f.Eski(aID)
             f.Show()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 End Class

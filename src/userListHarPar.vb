@@ -57,6 +57,7 @@ Public Class userListHarPar
 
             secKullanici.ValueMember = "KULKOD"
             secKullanici.DisplayMember = "KULADI"
+            If Con.State = ConnectionState.Open Then Con.Close()
 
             Dim DtServiceStates As New DataTable
             ' secDurum maps the SERAKTDURUM integer to the ServiceStates enum names, so stored
@@ -117,6 +118,7 @@ Public Class userListHarPar
             secEkip.DataSource = Dt
             secEkip.ValueMember = "EKIPID"
             secEkip.DisplayMember = "EKIPACIK"
+            If Con.State = ConnectionState.Open Then Con.Close()
         Catch ex As Exception
 
         End Try

@@ -238,6 +238,12 @@ VALUES (@p0,@p1,@p2,0,0,0,120,'20240502','10:30','2',3,N'ziyaret') SELECT SCOPE_
             f.GridView1.FocusedRowHandle = 5
             f.btnDetay.PerformClick()
             Assert.Equal({"Lütfen Önce Ürün Seçimi Yapınız ..."}, Messages.Said)
+
+            ' A paste onto a filled row puts the lines there and keeps that row below them.
+            Clipboard.SetText("YAG-1" & vbCrLf)
+            f.GridView1.FocusedRowHandle = 1
+            f.btnYapistir.PerformClick()
+            Assert.Equal({"YAG-1", "KMP-100"}, {Hucre(f, 1, "SERHARPARKOD"), Hucre(f, 2, "SERHARPARKOD")})
         End Using
         File.Delete(csv)
     End Sub
@@ -317,6 +323,20 @@ VALUES (@p0,@p1,@p2,0,0,0,120,'20240502','10:30','2',3,N'ziyaret') SELECT SCOPE_
         ' Nothing of the refused saves is kept: not the visit, not the lines before the bad one.
         Assert.Equal(0, Sayi("SELECT COUNT(*) FROM TSERVISAKT WHERE SERAKTSERID=@p0", serId))
         Assert.Equal(satirlar, Sayi("SELECT COUNT(*) FROM TSERVISHARPAR"))
+    End Sub
+
+    <Fact>
+    Public Sub RequestAndVisitWithEmptyColumnsOpenWithEmptyFields()
+        Dim serId = Istek()
+        TestServer.Sql("UPDATE TSERVIS SET SERGARANTIFLAG=NULL WHERE SERID=@p0", serId)
+        Dim aktId = Sayi("INSERT INTO TSERVISAKT (SERAKTSERID,SERAKTTARIH,SERAKTDURUM,SERAKTACIKLAMA) VALUES (@p0,'20240502 10:00',2,N'boş') SELECT SCOPE_IDENTITY()", serId)
+        Using f = Ac(serId, aktId)
+            Assert.False(f.chkGaranti.IsOn)
+            Assert.Equal((aktId.ToString, "boş"), (f.txtRefNo.Text, f.txtaciklama.Text))
+            Assert.Null(f.txtGonderiTipi.EditValue)
+            Assert.Null(f.txtbastar.EditValue)
+            Assert.Empty(Messages.Said)
+        End Using
     End Sub
 
     <Fact>

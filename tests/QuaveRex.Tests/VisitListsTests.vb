@@ -127,6 +127,24 @@ Public Class VisitListsTests
     End Sub
 
     <Fact>
+    Public Sub PartsListRefreshGivesBackItsConnections()
+        Dim connection = ObredexCommon.Islemler.Command.Connection, plain = connection.ConnectionString
+        Dim a = Code("R"), id = Request(a, #9/6/2031#)
+        Using f As New FrmListHarPar()
+            f.Show()
+            ' With one pooled connection, a refresh that keeps its connection open stops the next one.
+            connection.ConnectionString = plain & ";Max Pool Size=1;Connect Timeout=5"
+            f.btnYenile.PerformClick()
+            connection.ConnectionString = plain
+            Part(Visit(id, #9/6/2031#, 4), a)
+            connection.ConnectionString = plain & ";Max Pool Size=1;Connect Timeout=5"
+            f.btnYenile.PerformClick()
+            connection.ConnectionString = plain
+            Assert.NotEmpty(RowsOf(f.UserListHarPar1.GridViewListHarPar, "SERHARPARKOD", a))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TalepAndHareketOpenTheFocusedLinesRequestAndVisit()
         Dim a = Code("R"), b = Code("R")
         Dim ida = Request(a, #9/6/2031#), idb = Request(b, #9/6/2031#)
