@@ -99,6 +99,8 @@ Public Class FrmDashboardService
         Dim Tablo As New DataTable
         Dim latitudes As New List(Of Double) ' Latitude değerlerini tutacak liste
         Dim longitudes As New List(Of Double) ' Longitude değerlerini tutacak liste
+        ' Attached before the awaits, so every tile request carries this agent and referer.
+        AddHandler OpenStreetMapDataProvider1.WebRequest, AddressOf OnWebRequest
 
         If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Baglan.Open()
@@ -113,6 +115,7 @@ ISNULL((SELECT TOP 1 SERAKTDURUM FROM TSERVISAKT F WHERE SERAKTSERID=SERID ORDER
 
         Dim DataAdapter As SqlDataAdapter = New SqlDataAdapter(komut)
         DataAdapter.Fill(Tablo)
+        If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
         ' Adresleri topla
         For Each row As DataRow In Tablo.Rows
@@ -123,8 +126,8 @@ ISNULL((SELECT TOP 1 SERAKTDURUM FROM TSERVISAKT F WHERE SERAKTSERID=SERID ORDER
             Dim pinText = $"{CariÜnvan} - {SerialNo} - {StokName}"
             addresses.Add((CariAdres, CariÜnvan, SerialNo, StokName, pinText, row))
 
-            ' Geocoding task ekle
-            getList.Add(GetCoordinatesAsync(CariAdres))
+            ' Geocoding task ekle: one address at a time, so the service does not throttle them
+            getList.Add(Task.FromResult(Await GetCoordinatesAsync(CariAdres)))
         Next
 
         ' Tüm geocoding task'larının tamamlanmasını bekle
@@ -156,9 +159,6 @@ ISNULL((SELECT TOP 1 SERAKTDURUM FROM TSERVISAKT F WHERE SERAKTSERID=SERID ORDER
         End If
         ' Verinizi kaynağa ata
         VectorItemsLayer1.Data = MapItemStorage1
-        ' The handler is attached after the awaits, so tile requests made earlier are sent without
-        ' this agent and referer.
-        AddHandler OpenStreetMapDataProvider1.WebRequest, AddressOf OnWebRequest
 
     End Sub
 End Class
