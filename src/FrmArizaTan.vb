@@ -147,6 +147,7 @@ Public Class FrmArizaTan
             Dim Varmi As Integer = CInt(kmt.ExecuteScalar())
             If Varmi = 0 Then
             Else
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Msg.Mesaj("Kullanılmış Arıza Kodu Silinemez ...", True)
                 Exit Sub
             End If
@@ -154,6 +155,7 @@ Public Class FrmArizaTan
 
             If Msg.Sor(Msg.AskDelete, True) = Windows.Forms.DialogResult.OK Then
             Else
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Exit Sub
             End If
             ' The same command object is reused, so old parameters must be cleared first.
@@ -165,6 +167,8 @@ Public Class FrmArizaTan
 
             ' Reuses the @id parameter added for the header delete.
             kmt.CommandText = "DELETE FROM TSERVISTANARIZACOZ WHERE SERARIZACOZFISID=@id"
+            kmt.ExecuteNonQuery()
+            kmt.CommandText = "DELETE FROM TSERVISTANARIZASTK WHERE SERARIZAID=@id"
             kmt.ExecuteNonQuery()
 
             GetirAriza()
@@ -246,6 +250,7 @@ Public Class FrmArizaTan
                 Varmi = CInt(kmt.ExecuteScalar())
                 If Varmi = 0 Then
                 Else
+                    If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Msg.Mesaj("Arıza Kodu Daha Önce Tanımlanmış ...", True)
                     txtarizakod.Focus()
                     Exit Sub
@@ -257,6 +262,7 @@ Public Class FrmArizaTan
             ' The user confirms after validation and the duplicate check but before any write.
             If Msg.Sor(Msg.AskSave, False) = Windows.Forms.DialogResult.OK Then
             Else
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Exit Sub
             End If
 
@@ -366,7 +372,7 @@ Public Class FrmArizaTan
                         kmt.Parameters.AddWithValue("@stkkod", GridViewArizaStoklar.GetRowCellValue(i, "SERARIZASTKKOD").ToString.Trim())
                         kmt.Parameters.AddWithValue("@stkcins", GridViewArizaStoklar.GetRowCellValue(i, "SERARIZASTKCINS").ToString.Trim())
                         kmt.Parameters.AddWithValue("@stkbrm", GridViewArizaStoklar.GetRowCellValue(i, "SERARIZASTKBRM").ToString)
-                        kmt.Parameters.AddWithValue("@miktar", con.DecimalToSting(CStr(GridViewArizaStoklar.GetRowCellValue(i, "SERARIZASTKMIKTAR"))))
+                        kmt.Parameters.AddWithValue("@miktar", con.DecimalToSting(If(IsDBNull(GridViewArizaStoklar.GetRowCellValue(i, "SERARIZASTKMIKTAR")), 0, GridViewArizaStoklar.GetRowCellValue(i, "SERARIZASTKMIKTAR"))))
                         kmt.ExecuteNonQuery()
                     End If
                 Next
@@ -731,6 +737,7 @@ Public Class FrmArizaTan
                                 YanBekle = False
                                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
                             End If
+                            If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     End Select
             End Select
         Catch ex As Exception

@@ -410,6 +410,18 @@ Public Class DefinitionTests
     End Sub
 
     <Fact>
+    Public Sub ArizaSavesAPartWithNoQuantity()
+        Using f = Open(Of FrmArizaTan)("Arıza Tanımları")
+            f.txtarizakod.Text = "AR-A5" : f.txtaciklama.Text = "Sızıntı"
+            f.GridViewArizaStoklar.FocusedRowHandle = 0
+            f.GridViewArizaStoklar.SetFocusedRowCellValue("SERARIZASTKKOD", "Filtre")
+            f.btnKaydet.PerformClick()
+            Assert.Equal({"Kayıt Edilsin mi ?", "Kayıt Edildi ..."}, Messages.Said)
+            Assert.Equal(1, Count("TSERVISTANARIZASTK", "SERARIZASTKKOD='FLT-01' AND SERARIZASTKMIKTAR=0 AND SERARIZAID=(SELECT SERARIZAID FROM TSERVISTANARIZA WHERE SERARIZAKOD='AR-A5')"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ArizaDeletesAfterAsking()
         Using f = Open(Of FrmArizaTan)("Arıza Tanımları")
             f.txtarizakod.Text = "AR-A2" : f.txtaciklama.Text = "Ses var"
