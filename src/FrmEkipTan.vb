@@ -23,6 +23,7 @@ Public Class FrmEkipTan
 
         GetirEkip()
 
+        Yeni()
         GridControl1.DataSource = DtEkip
         Dim Layout As New ObredexCommon.Obredex.Editors.SaveRestore(Islemler.LayoutPath, Islemler.KulKod)
         ' Saved layouts are restored per user and form name. The filters are then cleared so a
@@ -70,9 +71,9 @@ Public Class FrmEkipTan
                 End If
             Next
             If Kont = 0 Then
-                ' The values are positional and follow the column order of TSERVISTANEKIP. They
-                ' only fit once Yeni or a team load has filled DtEkip with that schema. The first
-                ' three are placeholders for columns that are filled on save.
+                ' The values are positional and follow the column order of TSERVISTANEKIP, which
+                ' Yeni (also run on opening) or a team load gives DtEkip. The first three are
+                ' placeholders for columns that are filled on save.
                 DtEkip.Rows.Add(New Object() {0, 0, "", Kod, Adp, gorev})
             Else
                 Msg.Mesaj("Personel Daha Önce Seçilmiş ...", True)
@@ -220,7 +221,7 @@ Public Class FrmEkipTan
             Else
                 ID = CInt(txtId.Text.Trim)
             End If
-            If Msg.Sor(Msg.AskSave, False) = DialogResult.OK Then Else Exit Sub
+            If Msg.Sor(Msg.AskSave, False) = DialogResult.OK Then Else Baglan.Close() : Exit Sub
             ' The confirmation comes before the transaction, so declining writes nothing.
             Dim tr As SqlClient.SqlTransaction = Baglan.BeginTransaction
             kom.Transaction = tr
@@ -332,6 +333,7 @@ Public Class FrmEkipTan
                     tr.Rollback()
                 Catch
                 End Try
+                Msg.Hata(ex)
             End Try
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
@@ -425,6 +427,7 @@ Public Class FrmEkipTan
 
     Private Sub GridControl2_DoubleClick(sender As Object, e As EventArgs) Handles GridControl2.DoubleClick
         Try
+            If GridView2.FocusedRowHandle < 0 Then Exit Sub
             If Bekle Then
                 If Msg.Sor(Msg.AskAdd, True) = DialogResult.OK Then Else Exit Sub
             End If
@@ -458,7 +461,9 @@ Public Class FrmEkipTan
             Bekle = False
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
-        Catch
+        Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
 

@@ -220,6 +220,15 @@ Public Class DefinitionTests
     End Sub
 
     <Fact>
+    Public Sub EkipAddsAMemberOnAWindowNotClearedFirst()
+        Using f As New FrmEkipTan()
+            f.Show()
+            AddMember(f, "AHMET")
+            Assert.Equal((1, 0), (f.GridView1.DataRowCount, Messages.Said.Count))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EkipDeletesATeamAfterAsking()
         Using f = Open(Of FrmEkipTan)("Ekip Tanımları")
             f.txtAciklama.Text = "Ekip E3"
