@@ -54,7 +54,8 @@ Public Class FrmAracTan
             GridControl1.DataSource = Dt
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
-
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub BarButtonItem4_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem4.ItemClick
@@ -87,7 +88,7 @@ Public Class FrmAracTan
             Else
                 TmpId = txtId.Text.Trim
             End If
-            If Msg.Sor(Msg.AskSave, False) = DialogResult.OK Then Else Exit Sub
+            If Msg.Sor(Msg.AskSave, False) = DialogResult.OK Then Else Baglan.Close() : Exit Sub
             ' Plates are compared with all spaces removed on both sides, so "34 ABC 12" and
             ' "34ABC12" count as the same plate. When an existing record is edited, its own id is
             ' excluded, so saving it with an unchanged plate passes.
@@ -132,7 +133,8 @@ VALUES(@Plaka,@Cins,@Marka,@Model,@ModelYil)"
             Yeni()
             Bekle = False
         Catch ex As Exception
-
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -151,14 +153,16 @@ VALUES(@Plaka,@Cins,@Marka,@Model,@ModelYil)"
             Sayi = Cmd.ExecuteScalar
             If Sayi = 0 Then
             Else
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Msg.Hata(txtplaka.Text.Trim + " Plakalı Araç Serviste Kullanılmaktadır, Silinemez ...")
                 Exit Sub
             End If
             If txtId.Text.Trim = "" Then
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Msg.Mesaj("Silinecek Kayıt Bulunamadı ...", True)
                 Exit Sub
             End If
-            If Msg.Sor(Msg.AskDelete, True) = DialogResult.OK Then Else Exit Sub
+            If Msg.Sor(Msg.AskDelete, True) = DialogResult.OK Then Else Baglan.Close() : Exit Sub
             Cmd.CommandText = "Delete from TSERVISTANARAC Where SERARACID =@Id"
             Cmd.ExecuteNonQuery()
             Msg.Mesaj(Msg.Deleted, False)
@@ -208,6 +212,7 @@ VALUES(@Plaka,@Cins,@Marka,@Model,@ModelYil)"
 
     Private Sub GridControl1_DoubleClick(sender As Object, e As EventArgs) Handles GridControl1.DoubleClick
         Try
+            If GridView1.FocusedRowHandle < 0 Then Exit Sub
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             Dim Cmd As New SqlCommand

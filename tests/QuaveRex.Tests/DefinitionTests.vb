@@ -149,6 +149,22 @@ Public Class DefinitionTests
     End Sub
 
     <Fact>
+    Public Sub AracSaysWhyASaveFails()
+        Dim server = ObredexCommon.Islemler.Command.Connection.ConnectionString
+        ObredexCommon.Islemler.Command.Connection.ConnectionString = server.Replace("QuaveRex.1", "Yanlis")
+        Try
+            Using f = Open(Of FrmAracTan)("Araç Tanımları")
+                Messages.Said.Clear()
+                f.txtplaka.Text = "06 DEF 911"
+                f.BarButtonItem1.PerformClick()
+                Assert.Contains("Login failed", Messages.Said.Single())
+            End Using
+        Finally
+            ObredexCommon.Islemler.Command.Connection.ConnectionString = server
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub GonderiListsExportsSavesLoadsUpdatesDeletesClearsAndClosesAfterAsking()
         Define("TSERVISGONTIP", "GONTIPACIKLAMA", "Kargo G1")
         CommonSteps(Window(Open(Of FrmGonderiTan)("Gönderi Tipleri")), "Kargo G")
