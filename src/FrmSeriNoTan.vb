@@ -3,8 +3,7 @@ Imports ObredexCommon
 
 Public Class FrmSeriNoTan
     ''' <summary>
-    ''' One connection serves every query on this form; each operation opens it and closes it again,
-    ''' except after a save.
+    ''' One connection serves every query on this form; each operation opens it and closes it again.
     ''' </summary>
     Dim Baglan As New SqlClient.SqlConnection(Islemler.Command.Connection.ConnectionString)
     Public Msg As New ObredexCommon.Obredex.Editors.Messages(Islemler.ApplicationName)
@@ -64,6 +63,7 @@ Public Class FrmSeriNoTan
 
             ' Any other row that already holds this serial number stops the save.
             If result > 0 Then
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Msg.Mesaj("Seri Numarası Daha Önce Tanımlanmış!", True)
                 txtSeriNo.Focus()
                 Exit Sub
@@ -72,6 +72,7 @@ Public Class FrmSeriNoTan
 
             If Msg.Sor(Msg.AskSave, False) = DialogResult.OK Then
             Else
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Exit Sub
             End If
 
@@ -118,6 +119,7 @@ Public Class FrmSeriNoTan
             ' The form is cleared after every successful save, so the ID just written to txtId is
             ' replaced by "0" right away.
             Yeni()
+            ListSeriNo()
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
@@ -161,6 +163,8 @@ Public Class FrmSeriNoTan
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -279,6 +283,7 @@ Public Class FrmSeriNoTan
             End If
 
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -324,7 +329,7 @@ Public Class FrmSeriNoTan
             Yeni()
             ListSeriNo()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 End Class
