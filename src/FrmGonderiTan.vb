@@ -185,6 +185,7 @@ Public Class FrmGonderiTan
 #Region " GridControl DoubleClick "
     Private Sub GridControl1_DoubleClick(sender As Object, e As EventArgs) Handles GridControl1.DoubleClick
         Try
+            If Me.GridView1.FocusedRowHandle < 0 Then Exit Sub
             If Baglan.State = ConnectionState.Open Then
                 Baglan.Close()
             End If
@@ -256,6 +257,9 @@ Public Class FrmGonderiTan
             Sayi = CInt(sqlKmt.ExecuteScalar)
             If Sayi = 0 Then
             Else
+                If Baglan.State = ConnectionState.Open Then
+                    Baglan.Close()
+                End If
                 Msg.Hata("Silmek İstediğiniz Gönderi Tipi Mevcut Bir Aktivite'de Kullanılmaktadır, Silinemez ...")
                 Exit Sub
             End If
@@ -263,6 +267,9 @@ Public Class FrmGonderiTan
             s = Msg.Sor(Msg.AskDelete, True)
             If s = Windows.Forms.DialogResult.OK Then
             Else
+                If Baglan.State = ConnectionState.Open Then
+                    Baglan.Close()
+                End If
                 Exit Sub
             End If
             ' The command still carries the @id parameter added for the count query, so the delete
