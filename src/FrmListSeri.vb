@@ -66,6 +66,7 @@ Public Class FrmListSeri
             GridControl1.DataSource = DT
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub
@@ -149,7 +150,7 @@ Public Class FrmListSeri
             If e.RowHandle >= 0 Then
                 If GridView1.GetRowCellValue(e.RowHandle, "SERINO").ToString.Trim = "" Then
                     e.Appearance.BackColor = DevExpress.LookAndFeel.DXSkinColors.ForeColors.Critical
-                    e.Appearance.BackColor = Color.White
+                    e.Appearance.ForeColor = Color.White
                 End If
             End If
         Catch ex As Exception
