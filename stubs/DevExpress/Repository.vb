@@ -203,6 +203,10 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property OnText As String = "On"
         Public Property OffText As String = "Off"
         Public Property AutoWidth As Boolean
+        ''' <summary>A grid cell shows the switch's text for its state.</summary>
+        Public Overrides Function GetDisplayText(value As Object) As String
+            Return If(TypeOf value Is Boolean, If(CBool(value), OnText, OffText), MyBase.GetDisplayText(value))
+        End Function
     End Class
 
     Public Class RepositoryItemPictureEdit

@@ -562,7 +562,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 For Each c In VisibleColumns
                     Dim dc As DataGridViewColumn
                     Dim isBool = table IsNot Nothing AndAlso table.Columns.Contains(c.FieldName) AndAlso table.Columns(c.FieldName).DataType Is GetType(Boolean)
-                    If TypeOf c.ColumnEdit Is RepositoryItemCheckEdit AndAlso isBool Then
+                    If TypeOf c.ColumnEdit Is RepositoryItemCheckEdit AndAlso Not TypeOf c.ColumnEdit Is RepositoryItemToggleSwitch AndAlso isBool Then
                         dc = New DataGridViewCheckBoxColumn
                     ElseIf TypeOf c.ColumnEdit Is RepositoryItemPictureEdit Then
                         dc = New DataGridViewImageColumn With {.ImageLayout = DataGridViewImageCellLayout.Zoom}
