@@ -682,7 +682,7 @@ Partial Class FrmListService
         'GridColumn33
         '
         Me.GridColumn33.Caption = "Garanti Durumu"
-        Me.GridColumn33.ColumnEdit = Me.RepositoryItemToggleSwitch1
+        Me.GridColumn33.ColumnEdit = Me.secGaranti
         Me.GridColumn33.FieldName = "SERGARANTIFLAG2"
         Me.GridColumn33.Name = "GridColumn33"
         Me.GridColumn33.OptionsColumn.AllowFocus = False

@@ -111,8 +111,8 @@ Public Class FrmListService
             komut.Connection = Baglan
             ' SONDURUM is the status of the newest TSERVISAKT row for each service. Ties on
             ' SERAKTTARIH fall to the higher SERAKTID, and a service with no activity gets 0.
-            ' SERFLAG and SERGARANTIFLAG are cast to bit so the toggle-switch columns bind to a
-            ' Boolean.
+            ' SERFLAG and SERGARANTIFLAG are cast to bit so the toggle-switch and check-box columns
+            ' bind to a Boolean.
             komut.CommandText = "select 
 ISNULL((SELECT TOP 1 SERAKTDURUM FROM TSERVISAKT F WHERE SERAKTSERID=SERID ORDER BY F.SERAKTTARIH DESC,F.SERAKTID DESC),0) AS SONDURUM,
 *,cast(SERFLAG as bit) SERFLAG2,cast(SERGARANTIFLAG as bit) SERGARANTIFLAG2 from TSERVIS ORDER BY SERTAR DESC"

@@ -337,6 +337,12 @@ Public Class ServiceFormTests
             Assert.Equal("Ses ve titreşim", TestServer.Sql("SELECT SERTALEP FROM TSERVIS WHERE SERID=@p0", id))
             Assert.Equal("T7-ESKI-B,T7-GUNC-C", TestServer.Sql("SELECT MIN(ARIZAKOD) + ',' + MAX(ARIZAKOD) FROM TSERVISARIZA WHERE SERFISID=@p0", id))
             Assert.Equal(2, Count("SELECT COUNT(*) FROM TSERVISARIZA WHERE SERFISID=@p0", id))
+            ' Made a request with its planned dates cleared, it saves again.
+            f.txtservisbastarih.EditValue = Nothing : f.txtservisbittar.EditValue = Nothing
+            f.chkServis.IsOn = False
+            f.btn_Kaydet.PerformClick()
+            Assert.Equal("Kayıt Edildi ...", Messages.Said.Last)
+            Assert.Equal(0, Count("SELECT SERFLAG FROM TSERVIS WHERE SERID=@p0", id))
         End Using
     End Sub
 End Class

@@ -87,12 +87,14 @@ Public Class ServiceListTests
         Dim kat = Define("TSERVISTANTIP", "SERTIPACIKLAMA", "Kat " & Code("K"))
         Dim a = Code("L"), b = Code("L")
         Request(a, #3/1/2031#, temsilci:="AHMET", kategori:=kat)
-        Request(b, #3/2/2031#)
+        TestServer.Sql("UPDATE TSERVIS SET SERGARANTIFLAG=1 WHERE SERID=@p0", Request(b, #3/2/2031#))
         Using f As New FrmListService(False)
             f.Show()
             Dim v = f.GridViewServiceList
             Dim ra = RowsOf(v, "SERCARKOD", a).Single(), rb = RowsOf(v, "SERCARKOD", b).Single()
             Assert.True(rb < ra)
+            ' The type column is the service/request switch; the warranty column a check box.
+            Assert.Equal({"Servis", "False", "True"}, {Cell(f.GridControl1, ra, "SERFLAG2").Text, Cell(f.GridControl1, ra, "SERGARANTIFLAG2").Text, Cell(f.GridControl1, rb, "SERGARANTIFLAG2").Text})
             Assert.Equal("Ahmet Yılmaz", Cell(f.GridControl1, ra, "SERTEMSILCI").Text)
             Assert.Equal(CStr(TestServer.Sql("SELECT SERTIPACIKLAMA FROM TSERVISTANTIP WHERE SERTIPID=@p0", kat)), Cell(f.GridControl1, ra, "SERKATEGORI").Text)
             Assert.Equal({"Bölge", "Proje", "Sözleşme", "Kaynak", "Grup"},
