@@ -205,6 +205,7 @@ Partial Public Class FrmService
 
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Catch ex As Exception
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Msg.Hata(ex)
             End Try
 
@@ -252,7 +253,9 @@ Partial Public Class FrmService
             secEkip.DataSource = DTkategoria
             secEkip.ValueMember = "EKIPID"
             secEkip.DisplayMember = "EKIPACIK"
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 

@@ -73,6 +73,7 @@ Partial Public Class FrmService
             txtKategoriKod.Properties.DataSource = DtKategori
             txtKategoriKod.Properties.ValueMember = "SERTIPID"
             txtKategoriKod.Properties.DisplayMember = "SERTIPACIKLAMA"
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
@@ -262,10 +263,12 @@ AND ADRKONU=1 AND ADRKOD1=@ADRKOD1 AND ADRTIP=@ADRTIP"
 
             Else
                 Msg.Hata("Bu Talebe Ait Açılmış Servis Bulunmaktadır, Silinemez ...")
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Exit Sub
             End If
             If Msg.Sor(Msg.AskDelete, True) = System.Windows.Forms.DialogResult.OK Then
             Else
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Exit Sub
             End If
             ' The header and its fault lines are deleted together or not at all.

@@ -451,6 +451,7 @@ WHERE CARKOD + ' ' + CARUNVAN LIKE '%' + @ARA + '%'"
 
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
+            Wait.Close()
             Msg.Hata(ex)
         End Try
     End Sub
@@ -594,7 +595,7 @@ WHERE CARKOD + ' ' + CARUNVAN LIKE '%' + @ARA + '%'"
             Dim AktarimFrm As New FrmListDizaynTip(ObredexCommon.Obredex.Enums.Design.Moduller.Servis, txtkayitno.Text.Trim, "", "")
             AktarimFrm.Show()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 

@@ -49,6 +49,7 @@ Partial Public Class FrmService
             Dim islem As New FrmListServiceHar(False)
             islem.Show()
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub txtil_ButtonClick(sender As System.Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtil.ButtonClick
@@ -60,7 +61,7 @@ Partial Public Class FrmService
                 txtil.Text = sct.Result(0).BolgeIl.Trim
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub txtilce_ButtonClick(sender As System.Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtilce.ButtonClick
@@ -87,7 +88,7 @@ Partial Public Class FrmService
                 txtulke.Text = sct.Result(0).BolgeUlke.Trim
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub GridControl1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridControl1.DoubleClick
@@ -134,7 +135,7 @@ Partial Public Class FrmService
             Dim frm As FrmAktServis = New FrmAktServis(txtkayitno.Text.Trim)
             ' Negative handles are not data rows, so only a focused data row opens a record.
             If TileView1.FocusedRowHandle >= 0 Then
-                ' A non-numeric SERAKTID throws, and the empty Catch means nothing opens.
+                ' A non-numeric SERAKTID throws into the Catch, which reports it, and nothing opens.
                 Dim pno As Integer = TileView1.GetFocusedRowCellValue("SERAKTID").ToString
                 ' When Bekle is set, only an OK answer opens the record. Any other answer leaves
                 ' without showing the form.
@@ -146,7 +147,7 @@ Partial Public Class FrmService
                 frm.GetirParca()
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 End Class

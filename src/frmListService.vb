@@ -98,6 +98,7 @@ Public Class FrmListService
 
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub
@@ -122,6 +123,7 @@ ISNULL((SELECT TOP 1 SERAKTDURUM FROM TSERVISAKT F WHERE SERAKTSERID=SERID ORDER
             GridControl1.DataSource = dt
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub
@@ -175,7 +177,7 @@ ISNULL((SELECT TOP 1 SERAKTDURUM FROM TSERVISAKT F WHERE SERAKTSERID=SERID ORDER
             End If
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -258,7 +260,7 @@ ISNULL((SELECT TOP 1 SERAKTDURUM FROM TSERVISAKT F WHERE SERAKTSERID=SERID ORDER
             frmtalep.Yeni()
             frmtalep.Show()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
     ''' <summary>
@@ -326,7 +328,7 @@ ISNULL((SELECT TOP 1 SERAKTDURUM FROM TSERVISAKT F WHERE SERAKTSERID=SERID ORDER
 
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -335,7 +337,7 @@ ISNULL((SELECT TOP 1 SERAKTDURUM FROM TSERVISAKT F WHERE SERAKTSERID=SERID ORDER
             Dim frmexport As New ObredexForms.FrmExport(UserListHarPar1.GridViewListHarPar, "Servis Parça Listesi")
             frmexport.Show()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 End Class
