@@ -153,7 +153,8 @@ Partial Public Class FrmService
                         chkServis.IsOn = False
                     End If
 
-                    Dim gar As Integer = CInt(oku("SERGARANTIFLAG").ToString.Trim)
+                    ' A request with no warranty flag reads as 0, so its switch is off.
+                    Dim gar As Integer = If(IsDBNull(oku("SERGARANTIFLAG")), 0, CInt(oku("SERGARANTIFLAG").ToString.Trim))
                     If gar = 1 Then
                         chkGaranti.IsOn = True
                     Else

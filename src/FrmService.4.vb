@@ -324,12 +324,11 @@ Partial Public Class FrmService
                         ' 42 give "SR000042". EvrNo comes back as 43, the next number to issue. If
                         ' the number has more digits than the width, REPLICATE returns NULL and
                         ' only the prefix is left. If there is no counter row for the module,
-                        ' EvrNo is 0 and the number on the form is left unchanged. UPDLOCK holds the
-                        ' counter row until the commit, so a second save waits and gets the next number.
+                        ' EvrNo is 0 and the number on the form is left unchanged.
                         Kmt.CommandText = "DECLARE @ONTAKI Varchar(40),@HANE int,@NO int 
 SELECT @ONTAKI=ISNULL (EVRONTAKI,''),
 @NO=ISNULL (EVRNO,0),
-@HANE=ISNULL (EVRHANEBOY,0) FROM EVRAKNO WITH(UPDLOCK) WHERE EVRNOMODUL='" & Moduller.Servis & "'
+@HANE=ISNULL (EVRHANEBOY,0) FROM EVRAKNO WHERE EVRNOMODUL='" & Moduller.Servis & "'
 SELECT @ONTAKI +
 ISNULL( REPLICATE('0',(@HANE- LEN(@NO)))+CAST(@NO AS VARCHAR),'') AS EvrakNo,ISNULL(@NO+1,0) as EvrNo"
                         Dr = Kmt.ExecuteReader()

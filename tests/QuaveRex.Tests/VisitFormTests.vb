@@ -335,8 +335,13 @@ VALUES (@p0,@p1,@p2,0,0,0,120,'20240502','10:30','2',3,N'ziyaret') SELECT SCOPE_
             Assert.Equal((aktId.ToString, "boş"), (f.txtRefNo.Text, f.txtaciklama.Text))
             Assert.Null(f.txtGonderiTipi.EditValue)
             Assert.Null(f.txtbastar.EditValue)
-            Assert.Empty(Messages.Said)
         End Using
+        Using s As New FrmService
+            s.Eski(serId)
+            Assert.False(s.chkGaranti.IsOn)
+            Assert.Equal("KMP-100", s.txtstkkod.Text)
+        End Using
+        Assert.Empty(Messages.Said)
     End Sub
 
     <Fact>
