@@ -25,7 +25,7 @@ Public Module Program
         add("Hareket Parçaları", Function() New FrmListHarPar())
         add("Servis Haritası", Function() New FrmDashboardService())
         add("Arıza Tanımları", Function() Cleared(New FrmArizaTan()))
-        add("Ekip Tanımları", Function() Cleared(New FrmEkipTan()))
+        add("Ekip Tanımları", Function() New FrmEkipTan())
         add("Araç Tanımları", Function() New FrmAracTan())
         add("Gönderi Tipleri", Function() New FrmGonderiTan())
         add("Servis Kategorileri", Function() Cleared(New FrmKategoriTan()))
