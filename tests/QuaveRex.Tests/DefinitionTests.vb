@@ -8,7 +8,7 @@ Imports ObredexCariForms
 Imports ObredexForms
 Imports ObredexStokForms
 
-''' <summary>Issue 9: the six definition windows, each opened from the start's menu.</summary>
+''' <summary>The six definition windows, each opened from the start's menu.</summary>
 Public Class DefinitionTests
     Public Sub New()
         TestServer.Start()

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports ObredexCommon.Obredex.Editors
 
-''' <summary>The service request form (issue 7): its jobs through the form, then the rules its save rests on.</summary>
+''' <summary>The service request form: its jobs through the form, then the rules its save rests on.</summary>
 Public Class ServiceFormTests
     Public Sub New()
         TestServer.Start()

@@ -3,7 +3,7 @@ Imports ObredexCommon
 Imports ObredexCommon.Obredex.Editors
 Imports ObredexCommon.Obredex.Enums
 
-''' <summary>The service visit form (FrmAktServis), issue 8.</summary>
+''' <summary>The service visit form (FrmAktServis).</summary>
 Public Class VisitFormTests
     Public Sub New()
         TestServer.Start()
