@@ -102,17 +102,17 @@ Public Class FrmEkipTan
             Dim DtAdapterDetay As New SqlClient.SqlDataAdapter(Komutcuk)
             DtAdapterDetay.Fill(EkipSet, "TSERVISTANEKIP")
 
-            Dim BaBa As DataColumn
-            BaBa = EkipSet.Tables(0).Columns("EKIPID")
-            Dim AzMe As DataColumn
-            AzMe = EkipSet.Tables(1).Columns("EKIPFISID")
+            Dim AnaKolon As DataColumn
+            AnaKolon = EkipSet.Tables(0).Columns("EKIPID")
+            Dim DetayKolon As DataColumn
+            DetayKolon = EkipSet.Tables(1).Columns("EKIPFISID")
 
             Dim Iliski As DataRelation
             ' Passing False means no constraints are created, so detail rows whose EKIPFISID
             ' matches no team do not make loading fail. The name "Detay" must match the
             ' RelationName of the grid level node in the designer, or the member sub-grid will not
             ' show.
-            Iliski = New DataRelation("Detay", BaBa, AzMe, False)
+            Iliski = New DataRelation("Detay", AnaKolon, DetayKolon, False)
             EkipSet.Relations.Add(Iliski)
 
             GridControl2.DataSource = EkipSet.Tables("TSERVISEKIP")
@@ -165,8 +165,8 @@ Public Class FrmEkipTan
             ' WHERE 1=0 returns no rows, so Fill gives DtEkip the table's columns with no data.
             kom.CommandText = "SELECT * FROM TSERVISTANEKIP WHERE 1=0"
             DtEkip.Rows.Clear()
-            Dim AdapterAdap As New SqlClient.SqlDataAdapter(kom)
-            AdapterAdap.Fill(DtEkip)
+            Dim Adapter As New SqlClient.SqlDataAdapter(kom)
+            Adapter.Fill(DtEkip)
 
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Bekle = False
@@ -449,8 +449,8 @@ Public Class FrmEkipTan
                 kom.Parameters.Clear()
                 kom.Parameters.AddWithValue("@EKIPFISID", txtId.Text.Trim)
                 DtEkip.Rows.Clear()
-                Dim Adaper As New SqlClient.SqlDataAdapter(kom)
-                Adaper.Fill(DtEkip)
+                Dim Adapter As New SqlClient.SqlDataAdapter(kom)
+                Adapter.Fill(DtEkip)
 
             Else
                 Reader.Close()

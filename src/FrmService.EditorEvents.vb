@@ -85,8 +85,8 @@ Partial Public Class FrmService
     ''' </summary>
     Private Sub txtozkod1_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles txtozkod1.ButtonClick, txtozkod2.ButtonClick, txtozkod3.ButtonClick, txtozkod4.ButtonClick, txtozkod5.ButtonClick
         Try
-            Dim ax As Integer = CInt(TryCast(sender, ButtonEdit).Tag)
-            Dim frm As New FrmListOzkod(ax, Moduller.Servis)
+            Dim OzkodNo As Integer = CInt(TryCast(sender, ButtonEdit).Tag)
+            Dim frm As New FrmListOzkod(OzkodNo, Moduller.Servis)
 
             If frm.ShowDialog = DialogResult.OK Then
                 TryCast(sender, ButtonEdit).Text = frm.Result(0).OzKod
@@ -395,17 +395,17 @@ WHERE CARKOD + ' ' + CARUNVAN LIKE '%' + @ARA + '%'"
 
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
-                    Dim ax As String = dt.Rows(0)("STKKOD").ToString.Trim
-                    Dim az As String = dt.Rows(0)("SERINO").ToString.Trim
-                    Dim bx As String = dt.Rows(0)("STKCINS").ToString.Trim
+                    Dim StkKod As String = dt.Rows(0)("STKKOD").ToString.Trim
+                    Dim SeriNo As String = dt.Rows(0)("SERINO").ToString.Trim
+                    Dim StkCins As String = dt.Rows(0)("STKCINS").ToString.Trim
 
                     ' The serial and name are assigned after GetirStok, so the row's values are
                     ' what remain in the fields.
-                    If ax <> "" Then
-                        GetirStok(ax)
+                    If StkKod <> "" Then
+                        GetirStok(StkKod)
 
-                        txtSeriNo.Text = az
-                        txtstkcins.Text = bx
+                        txtSeriNo.Text = SeriNo
+                        txtstkcins.Text = StkCins
                     End If
 
                 End If
@@ -432,17 +432,17 @@ WHERE CARKOD + ' ' + CARUNVAN LIKE '%' + @ARA + '%'"
                     da.Fill(dt)
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     If dt.Rows.Count = 1 Then
-                        Dim ax As String = dt.Rows(0)("CARKOD").ToString.Trim
-                        Dim axx As String = dt.Rows(0)("STKKOD").ToString.Trim
-                        Dim adr As String = dt.Rows(0)("STKCINS").ToString.Trim
+                        Dim CarKod As String = dt.Rows(0)("CARKOD").ToString.Trim
+                        Dim StkKod As String = dt.Rows(0)("STKKOD").ToString.Trim
+                        Dim StkCins As String = dt.Rows(0)("STKCINS").ToString.Trim
 
-                        If axx <> "" Then
-                            GetirStok(axx)
+                        If StkKod <> "" Then
+                            GetirStok(StkKod)
                         End If
-                        If ax <> "" Then
-                            CariGetir(ax)
+                        If CarKod <> "" Then
+                            CariGetir(CarKod)
                         End If
-                        txtstkcins.Text = adr
+                        txtstkcins.Text = StkCins
                     End If
 
                     Wait.Close()

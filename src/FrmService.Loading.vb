@@ -302,9 +302,9 @@ Partial Public Class FrmService
             ' Sorting by descending ID puts the highest fault IDs at the top of the list.
             Sorgu.CommandText = "Select * FROM TSERVISTANARIZA ORDER BY SERARIZAID DESC"
             Dim da As New SqlClient.SqlDataAdapter(Sorgu)
-            Dim dt121 As New DataTable
-            da.Fill(dt121)
-            txtArizaSec.Properties.DataSource = dt121
+            Dim dtAriza As New DataTable
+            da.Fill(dtAriza)
+            txtArizaSec.Properties.DataSource = dtAriza
             txtArizaSec.Properties.ValueMember = "SERARIZAID"
             txtArizaSec.Properties.DisplayMember = "SERARIZAACIK"
             If Baglan.State = ConnectionState.Open Then Baglan.Close()

@@ -45,12 +45,12 @@ Partial Public Class FrmService
             ' closed first.
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
-            Dim SQLCuzdan As New SqlClient.SqlCommand
-            SQLCuzdan.Connection = Baglan
+            Dim SQLKomut As New SqlClient.SqlCommand
+            SQLKomut.Connection = Baglan
             ' The condition 1=0 returns no rows, so Fill only adds the table's columns to
             ' DtService. This gives an empty, correctly shaped table for a new request.
-            SQLCuzdan.CommandText = "SELECT * FROM TSERVISARIZA where 1=0 "
-            Dim DrDetay As New SqlClient.SqlDataAdapter(SQLCuzdan)
+            SQLKomut.CommandText = "SELECT * FROM TSERVISARIZA where 1=0 "
+            Dim DrDetay As New SqlClient.SqlDataAdapter(SQLKomut)
             DrDetay.Fill(DtService)
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             ' A freshly cleared form has nothing to confirm before the next clear.
@@ -64,10 +64,10 @@ Partial Public Class FrmService
         Try
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
-            Dim SQLCuzdan As New SqlClient.SqlCommand
-            SQLCuzdan.Connection = Baglan
-            SQLCuzdan.CommandText = "select * from TSERVISTANTIP ORDER BY SERTIPID DESC"
-            Dim DrKategori As New SqlClient.SqlDataAdapter(SQLCuzdan)
+            Dim SQLKomut As New SqlClient.SqlCommand
+            SQLKomut.Connection = Baglan
+            SQLKomut.CommandText = "select * from TSERVISTANTIP ORDER BY SERTIPID DESC"
+            Dim DrKategori As New SqlClient.SqlDataAdapter(SQLKomut)
             Dim DtKategori As New DataTable
             DrKategori.Fill(DtKategori)
             txtKategoriKod.Properties.DataSource = DtKategori

@@ -97,8 +97,8 @@ Partial Public Class FrmService
                     If CType(txtkayittarih.EditValue, DateTime).ToString("yyyyMMdd") < Now.ToString("yyyyMMdd") Then
                         Dim question As String = ""
                         question = "Dikkat " & SerTalepVar & " Tarihi Bugünden Küçük ..." & vbCrLf & "Yinede Kayıt İşlemine Devam Etmek İstediğinizden Emin misiniz ..."
-                        Dim Dialou = Msg.Sor(question, True)
-                        If Dialou = DialogResult.OK Then
+                        Dim Cevap = Msg.Sor(question, True)
+                        If Cevap = DialogResult.OK Then
                         Else
                             Exit Sub
                         End If
@@ -237,9 +237,9 @@ Partial Public Class FrmService
                 Kmt.Parameters.AddWithValue("@CARKOD", txtCarKod.Text.Trim())
                 Kmt.Parameters.AddWithValue("@SERINO", txtSeriNo.Text.Trim())
                 Dim adapterserino As New SqlClient.SqlDataAdapter(Kmt)
-                Dim tableserinntrns As New DataTable()
-                adapterserino.Fill(tableserinntrns)
-                If tableserinntrns.Rows.Count = 0 Then
+                Dim tableserino As New DataTable()
+                adapterserino.Fill(tableserino)
+                If tableserino.Rows.Count = 0 Then
                     Msg.Mesaj("Müşteriye Ait Ürün Bulunamadı ...", True)
                     txtSeriNo.Focus()
                     Exit Sub

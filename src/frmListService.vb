@@ -66,11 +66,11 @@ Public Class FrmListService
             Dim kom As New SqlCommand
             kom.Connection = Baglan
             kom.CommandText = "SELECT SERTIPID,SERTIPACIKLAMA FROM TSERVISTANTIP"
-            Dim dasxx As New SqlDataAdapter(kom)
-            Dim dtsxx As New DataTable
-            dasxx.Fill(dtsxx)
+            Dim daKategori As New SqlDataAdapter(kom)
+            Dim dtKategori As New DataTable
+            daKategori.Fill(dtKategori)
 
-            kategori.DataSource = dtsxx
+            kategori.DataSource = dtKategori
             kategori.ValueMember = "SERTIPID"
             kategori.DisplayMember = "SERTIPACIKLAMA"
 

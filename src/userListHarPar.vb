@@ -132,7 +132,6 @@ Public Class userListHarPar
             ' get a number, starting at 1.
             If e.Info.IsRowIndicator And e.RowHandle >= 0 Then
                 e.Info.DisplayText = (e.RowHandle + 1).ToString
-                Dim bnmbnm As Boolean = False
                 e.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
             End If
         Catch ex As Exception
