@@ -104,7 +104,7 @@ Public Class FrmArizaTan
 
     End Sub
 
-    Private Sub btnKapat_ItemClick_1(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKapat.ItemClick
+    Private Sub btnKapat_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKapat.ItemClick
         Try
             Me.Close()
         Catch ex As Exception
@@ -203,7 +203,7 @@ Public Class FrmArizaTan
             TreeList1.ClearColumnsFilter()
 
             Dim view As DevExpress.XtraGrid.Views.Grid.GridView
-            view = TryCast(GridViewArizaStoklar, DevExpress.XtraGrid.Views.Grid.GridView)
+            view = GridViewArizaStoklar
 
             ' Posts the cell being edited into the DataTable so the save loop reads it.
             view.CloseEditor()
@@ -556,8 +556,8 @@ Public Class FrmArizaTan
 
     Private Sub GridControl1_KeyDown(sender As Object, e As KeyEventArgs) Handles GridControl1.KeyDown
         Try
-            ' 13 is the Enter key, which opens the focused record like a double-click.
-            If e.KeyCode = 13 Then
+            ' The Enter key opens the focused record like a double-click.
+            If e.KeyCode = Keys.Enter Then
                 GridControl1_DoubleClick(sender, e)
             End If
         Catch ex As Exception
