@@ -198,7 +198,7 @@ Partial Public Class FrmAktServis
 
     End Sub
 
-    Private Sub BarButtonItem2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSil.ItemClick
+    Private Sub btnSil_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSil.ItemClick
         Try
             ' An empty or "0" reference means the record was never saved, so there is nothing to
             ' delete.
@@ -258,7 +258,7 @@ Partial Public Class FrmAktServis
 
     End Sub
 
-    Private Sub BarButtonItem8_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYazdir.ItemClick
+    Private Sub btnYazdir_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYazdir.ItemClick
         Try
             Try
                 ' The print design list is keyed on this record's reference number.
@@ -273,7 +273,7 @@ Partial Public Class FrmAktServis
         End Try
     End Sub
 
-    Private Sub BarButtonItem8_ItemClick_1(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem8.ItemClick
+    Private Sub BarButtonItem8_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem8.ItemClick
         Try
             ' Documents are attached to the service id, so they are shared with the service
             ' record.
@@ -299,7 +299,7 @@ Partial Public Class FrmAktServis
         End Try
     End Sub
 
-    Private Sub BarButtonItem9_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDepoFis.ItemClick
+    Private Sub btnDepoFis_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDepoFis.ItemClick
 
         Try
             FDepoTalep = New ObredexStokForms.FrmDepoTalep

@@ -138,7 +138,7 @@ VALUES(@Plaka,@Cins,@Marka,@Model,@ModelYil)"
         End Try
     End Sub
 
-    Private Sub BarButtonItem3_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSil.ItemClick
+    Private Sub btnSil_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSil.ItemClick
         Try
             Dim Sayi As Integer = 0
             If Baglan.State = ConnectionState.Open Then Baglan.Close()

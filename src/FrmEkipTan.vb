@@ -294,7 +294,7 @@ Public Class FrmEkipTan
         End Try
     End Sub
 
-    Private Sub BarButtonItem3_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btn_Sil.ItemClick
+    Private Sub btn_Sil_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btn_Sil.ItemClick
         Try
             If txtId.Text.Trim = "" Then
                 Msg.Mesaj("Silinecek Kayıt Bulunamadı ...", True)

@@ -27,7 +27,7 @@ Public Class FrmListHarPar
         btnFiltre.EditValue = "Tamamlanan"
     End Sub
 
-    Private Sub BarButtonItem3_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDisaVer.ItemClick
+    Private Sub btnDisaVer_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDisaVer.ItemClick
         Try
             Dim Windows As New ObredexForms.FrmExport(UserListHarPar1.GridViewListHarPar, "Servis Parça Listesi")
             Windows.Show()
@@ -36,7 +36,7 @@ Public Class FrmListHarPar
         End Try
     End Sub
 
-    Private Sub BarButtonItem1_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnOtomatikGenislik.ItemClick
+    Private Sub btnOtomatikGenislik_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnOtomatikGenislik.ItemClick
         Try
 
         Catch ex As Exception
@@ -44,7 +44,7 @@ Public Class FrmListHarPar
         End Try
     End Sub
 
-    Private Sub BarButtonItem4_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKapat.ItemClick
+    Private Sub btnKapat_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKapat.ItemClick
         Try
             Close()
         Catch ex As Exception
@@ -62,7 +62,7 @@ Public Class FrmListHarPar
         End Try
     End Sub
 
-    Private Sub BarButtonItem2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYenile.ItemClick
+    Private Sub btnYenile_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYenile.ItemClick
         Try
             UserListHarPar1.Liste(DurumId, 0)
         Catch ex As Exception

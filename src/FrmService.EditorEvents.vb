@@ -190,7 +190,7 @@ Partial Public Class FrmService
     ''' <summary>
     ''' The group's custom button opens a new fault definition form.
     ''' </summary>
-    Private Sub GroupControl1_CustomButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.BaseButtonEventArgs) Handles GroupControl5.CustomButtonClick
+    Private Sub GroupControl5_CustomButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.BaseButtonEventArgs) Handles GroupControl5.CustomButtonClick
         Try
             Dim frm As New FrmArizaTan
             frm.Yeni()
@@ -576,7 +576,7 @@ WHERE CARKOD + ' ' + CARUNVAN LIKE '%' + @ARA + '%'"
             Msg.Hata(ex)
         End Try
     End Sub
-    Private Sub BarButtonItem2_ItemClick_1(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btn_Aktivite.ItemClick
+    Private Sub btn_Aktivite_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btn_Aktivite.ItemClick
         Try
             ' CInt throws on an empty or non-numeric record number, and this handler swallows the
             ' error, so nothing opens. The button is enabled only when the record number is

@@ -242,7 +242,7 @@ AND ADRKONU=1 AND ADRKOD1=@ADRKOD1 AND ADRTIP=@ADRTIP"
     ''' <summary>
     ''' Deletes the request only if no service activity references it.
     ''' </summary>
-    Private Sub BarButtonItem2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btn_Sil.ItemClick
+    Private Sub btn_Sil_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btn_Sil.ItemClick
         Try
             ' An empty number or 0 means no saved request is loaded.
             If txtkayitno.Text.Trim = "" Or txtkayitno.Text.Trim = "0" Then

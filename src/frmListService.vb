@@ -144,7 +144,7 @@ ISNULL((SELECT TOP 1 SERAKTDURUM FROM TSERVISAKT F WHERE SERAKTSERID=SERID ORDER
         End Try
     End Sub
 
-    Private Sub BarButtonItem2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSerDisaVer.ItemClick
+    Private Sub btnSerDisaVer_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSerDisaVer.ItemClick
         Try
             Dim frmexport As New ObredexForms.FrmExport(GridViewServiceList, "Servis Talep Listesi")
             frmexport.Show()
@@ -181,7 +181,7 @@ ISNULL((SELECT TOP 1 SERAKTDURUM FROM TSERVISAKT F WHERE SERAKTSERID=SERID ORDER
         End Try
     End Sub
 
-    Private Sub GridControl1_DoubleClick_1(sender As Object, e As EventArgs) Handles GridControl1.DoubleClick
+    Private Sub GridControl1_DoubleClick(sender As Object, e As EventArgs) Handles GridControl1.DoubleClick
         Try
             If GridViewServiceList.FocusedRowHandle >= 0 Then
                 Dim id As Integer = GridViewServiceList.GetFocusedRowCellValue("SERID").ToString.Trim
@@ -206,7 +206,7 @@ ISNULL((SELECT TOP 1 SERAKTDURUM FROM TSERVISAKT F WHERE SERAKTSERID=SERID ORDER
     Private Sub GridControl1_KeyDown(sender As Object, e As KeyEventArgs) Handles GridControl1.KeyDown
         Try
             ' Enter uses the same path as a double-click.
-            If e.KeyCode = Keys.Enter Then GridControl1_DoubleClick_1(sender, e)
+            If e.KeyCode = Keys.Enter Then GridControl1_DoubleClick(sender, e)
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
@@ -220,7 +220,7 @@ ISNULL((SELECT TOP 1 SERAKTDURUM FROM TSERVISAKT F WHERE SERAKTSERID=SERID ORDER
             Msg.Hata(ex)
         End Try
     End Sub
-    Private Sub GridView1_CustomColumnDisplayText(ByVal sender As Object, ByVal e As CustomColumnDisplayTextEventArgs) Handles GridViewServiceList.CustomColumnDisplayText
+    Private Sub GridViewServiceList_CustomColumnDisplayText(ByVal sender As Object, ByVal e As CustomColumnDisplayTextEventArgs) Handles GridViewServiceList.CustomColumnDisplayText
         Try
             If e.Column.FieldName = "SERBASTAR" Or e.Column.FieldName = "SERBITTAR" Then
                 ' A date in year 1900 counts as "not set" and shows blank, the same as DBNull.
@@ -248,7 +248,7 @@ ISNULL((SELECT TOP 1 SERAKTDURUM FROM TSERVISAKT F WHERE SERAKTSERID=SERID ORDER
     Private Sub BarButtonItem5_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem5.ItemClick
         Try
             ' The Düzenle button reuses the double-click path.
-            GridControl1_DoubleClick_1(sender, e)
+            GridControl1_DoubleClick(sender, e)
         Catch ex As Exception
 
         End Try
@@ -274,7 +274,7 @@ ISNULL((SELECT TOP 1 SERAKTDURUM FROM TSERVISAKT F WHERE SERAKTSERID=SERID ORDER
             Msg.Hata(ex)
         End Try
     End Function
-    Private Sub GridView1_RowCellStyle(ByVal sender As Object, ByVal e As RowCellStyleEventArgs) Handles GridViewServiceList.RowCellStyle
+    Private Sub GridViewServiceList_RowCellStyle(ByVal sender As Object, ByVal e As RowCellStyleEventArgs) Handles GridViewServiceList.RowCellStyle
         Try
 
 
@@ -317,7 +317,7 @@ ISNULL((SELECT TOP 1 SERAKTDURUM FROM TSERVISAKT F WHERE SERAKTSERID=SERID ORDER
         End Try
     End Sub
 
-    Private Sub GridView1_FocusedRowObjectChanged(ByVal sender As Object, ByVal e As FocusedRowObjectChangedEventArgs) Handles GridViewServiceList.FocusedRowObjectChanged
+    Private Sub GridViewServiceList_FocusedRowObjectChanged(ByVal sender As Object, ByVal e As FocusedRowObjectChangedEventArgs) Handles GridViewServiceList.FocusedRowObjectChanged
         Try
             If GridViewServiceList.FocusedRowHandle >= 0 Then
                 ' Reloads the parts list whenever focus moves to a data row. Focus on a group row
