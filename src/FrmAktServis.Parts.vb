@@ -473,7 +473,7 @@ Partial Public Class FrmAktServis
             For index = 0 To DT.Rows.Count - 1
                 ' Focus moves to each row before its code is set, because CellValueChanged and
                 ' UrunGetir fill the focused row.
-                GridView1.FocusedRowHandle = ((Foc) + 1 + index)
+                GridView1.FocusedRowHandle = Foc + 1 + index
                 GridView1.SetFocusedRowCellValue("SERHARPARKOD", DT.Rows(index)(0).ToString().Trim())
                 GridView1.SetFocusedRowCellValue("SERHARPARMIKTAR", DT.Rows(index)(1).ToString().Trim())
             Next

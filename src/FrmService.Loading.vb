@@ -81,32 +81,32 @@ Partial Public Class FrmService
             komuta.Parameters.AddWithValue("@SERID", txtkayitno.Text)
 
             Dim dataAdapter As New SqlClient.SqlDataAdapter(komuta)
-            Dim DTkategoria As New DataTable
-            dataAdapter.Fill(DTkategoria)
+            Dim DtAktivite As New DataTable
+            dataAdapter.Fill(DtAktivite)
             ' RESIM is added after Fill, so it exists only in this client table and is never part
             ' of the query.
-            DTkategoria.Columns.Add("RESIM", GetType(Image))
-            Dim satirSayi As Integer = DTkategoria.Rows.Count - 1
+            DtAktivite.Columns.Add("RESIM", GetType(Image))
+            Dim satirSayi As Integer = DtAktivite.Rows.Count - 1
 
             For index = 0 To satirSayi
                 ' SERAKTDURUM must hold the enum's numeric value as text. A non-numeric value
                 ' throws, the outer Catch reports it, and no timeline is shown. A state outside
                 ' these five cases leaves RESIM as DBNull, so that entry gets no icon.
-                Select Case CType(DTkategoria.Rows(index).Item("SERAKTDURUM").ToString, Enums.ServiceStates)
+                Select Case CType(DtAktivite.Rows(index).Item("SERAKTDURUM").ToString, Enums.ServiceStates)
                     Case Enums.ServiceStates.Talep
-                        DTkategoria.Rows(index).Item("RESIM") = My.Resources.schedule_64px
+                        DtAktivite.Rows(index).Item("RESIM") = My.Resources.schedule_64px
                     Case Enums.ServiceStates.Servis
-                        DTkategoria.Rows(index).Item("RESIM") = My.Resources.Tools_64px
+                        DtAktivite.Rows(index).Item("RESIM") = My.Resources.Tools_64px
                     Case Enums.ServiceStates.Yaniginda
-                        DTkategoria.Rows(index).Item("RESIM") = My.Resources.administrative_tools_64px
+                        DtAktivite.Rows(index).Item("RESIM") = My.Resources.administrative_tools_64px
                     Case Enums.ServiceStates.Kapali
-                        DTkategoria.Rows(index).Item("RESIM") = My.Resources.Checkmark_64px
+                        DtAktivite.Rows(index).Item("RESIM") = My.Resources.Checkmark_64px
                     Case Enums.ServiceStates.Iptal
-                        DTkategoria.Rows(index).Item("RESIM") = My.Resources.cancel_64px
+                        DtAktivite.Rows(index).Item("RESIM") = My.Resources.cancel_64px
                 End Select
             Next
 
-            GridControl2.DataSource = DTkategoria
+            GridControl2.DataSource = DtAktivite
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
             Msg.Hata(ex)
@@ -218,7 +218,7 @@ Partial Public Class FrmService
             Sorgu.CommandText = "SELECT * FROM TSERVISARIZA WHERE SERFISID='" & RefNo & "' "
             ' The connection was closed above. Fill opens it for the query and closes it again
             ' afterward.
-            Dim dataAdapter As New SqlClient.SqlDataAdapter((Sorgu))
+            Dim dataAdapter As New SqlClient.SqlDataAdapter(Sorgu)
             dataAdapter.Fill(DtService)
             DtService.AcceptChanges()
 
@@ -247,11 +247,11 @@ Partial Public Class FrmService
             Dim komut As New SqlClient.SqlCommand
             komut.Connection = Baglan
             komut.CommandText = "SELECT * FROM TSERVISEKIP WITH(NOLOCK)"
-            Dim DTkategoria As New DataTable
+            Dim DtAktivite As New DataTable
             Dim dataAdapter As New SqlClient.SqlDataAdapter(komut)
-            dataAdapter.Fill(DTkategoria)
+            dataAdapter.Fill(DtAktivite)
 
-            secEkip.DataSource = DTkategoria
+            secEkip.DataSource = DtAktivite
             secEkip.ValueMember = "EKIPID"
             secEkip.DisplayMember = "EKIPACIK"
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
@@ -274,14 +274,14 @@ Partial Public Class FrmService
             ' Priorities come from values already stored on service records. With no records the
             ' list is empty, and a priority nobody has used yet is never offered.
             Sorgu.CommandText = "select SERONCELIK FROM TSERVIS group by SERONCELIK"
-            Dim dataAdapter As New SqlClient.SqlDataAdapter((Sorgu))
-            Dim DTkategor As New DataTable
-            dataAdapter.Fill(DTkategor)
+            Dim dataAdapter As New SqlClient.SqlDataAdapter(Sorgu)
+            Dim DtOncelik As New DataTable
+            dataAdapter.Fill(DtOncelik)
             Baglan.Close()
             txtoncelikdurumu.Properties.Items.Clear()
-            Dim satirSayi As Integer = DTkategor.Rows.Count - 1
+            Dim satirSayi As Integer = DtOncelik.Rows.Count - 1
             For index = 0 To satirSayi
-                txtoncelikdurumu.Properties.Items.Add(DTkategor(index).Item(0).ToString)
+                txtoncelikdurumu.Properties.Items.Add(DtOncelik(index).Item(0).ToString)
             Next
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
